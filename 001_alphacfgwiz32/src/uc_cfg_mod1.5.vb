@@ -1,0 +1,724 @@
+Imports System.IO.File
+Imports System.Management
+Imports pcs = pristinemdlctr.proc_startinfo
+Imports pristinemdlctr.mlang
+Imports pristinemdlctr.reg_core
+Imports pristinemdlctr.theme
+
+Partial Public Class uc_cfg_mod1
+    Inherits System.Windows.Forms.UserControl
+
+
+    Private Sub switch_trackbar()
+        On Error Resume Next
+
+        ' The checkbox is shown only on levels 3 and 4. The description box shrinks from 163 to
+        ' 130 pixels to make room for it.
+        If TrackBar.Value = 4 OrElse TrackBar.Value = 3 Then
+            Ch_alpha.Visible = True
+            Label2.Size = New Point(134, 130)
+            load_rect_settings()
+        Else
+            Ch_alpha.Visible = False
+            Label2.Size = New Point(134, 163)
+        End If
+
+        If TrackBar.Value <> 0 Then
+            If Button1.Enabled = False Then
+                Button1.Enabled = True
+            End If
+        End If
+
+        If Label2.Visible = False Then
+            Label2.Visible = True
+        End If
+
+        ' Each level copies the current images into old before loading the new ones. The copies
+        ' keep the fade source independent of the bitmap that is replaced.
+        If TrackBar.Value = 0 Then
+            Button2.Enabled = True
+            oldimage1 = New Bitmap(newimage1)
+            newimage1 = New Bitmap(My.Resources.bottom_wiz2)
+            oldimage2 = New Bitmap(newimage2)
+            newimage2 = New Bitmap(My.Resources.mainpanel_wiz_dblue)
+
+
+            ' Level 0 leaves Button1 enabled only when Lab_switch1 is enabled.
+            If Lab_switch1.Enabled = True Then
+                Lab_switch1.Font = New Font("Arial", 10)
+            Else
+                Lab_switch1.Font = New Font("Arial", 7)
+                Button1.Enabled = False
+            End If
+
+            Lab_switch2.Font = New Font("Arial", 7)
+            Lab_switch3.Font = New Font("Arial", 7)
+            Lab_switch4.Font = New Font("Arial", 7)
+            Lab_switch5.Font = New Font("Arial", 7)
+
+            Lab_switch1.ForeColor = Color.FromArgb(34, 33, 63)
+            Lab_switch2.ForeColor = Color.Black
+            Lab_switch3.ForeColor = Color.Black
+            Lab_switch4.ForeColor = Color.Black
+            Lab_switch5.ForeColor = Color.Black
+
+            ' get_lang 0 is English and 1 is Romanian. Any other value leaves the texts unchanged.
+            If get_lang() = 0 Then
+                Lab_desc2.Text = "Click 'Next' to continue, or 'Finish' to apply the configuration settings."
+
+                Label2.Text = vbCrLf & "Restore the settings of the previous " & _
+                "configuration that existed before using this expert. The system " & _
+                "will return to its initial state."
+
+            ElseIf get_lang() = 1 Then
+
+                Label2.Text = vbCrLf & "Restaurati setarile de configurare anterioare " & _
+                "existente inainte de folosirea acestui expert. Sistemul " & _
+                "va reveni la starea initiala."
+                Lab_desc2.Text = "Clicati pe 'Inainte' pentru a continua, sau 'Terminare' pentru a aplica setarile curente."
+
+            End If
+
+            Panel4.BackgroundImage = My.Resources.mainpanel_wiz_dblue
+        ElseIf TrackBar.Value = 1 Then
+            oldimage1 = New Bitmap(newimage1)
+            newimage1 = New Bitmap(My.Resources.bottom_wiz_b2)
+            oldimage2 = New Bitmap(newimage2)
+            newimage2 = New Bitmap(My.Resources.mainpanel_wiz_blue)
+
+            Lab_switch1.Font = New Font("Arial", 7)
+            Lab_switch2.Font = New Font("Arial", 10)
+            Lab_switch3.Font = New Font("Arial", 7)
+            Lab_switch4.Font = New Font("Arial", 7)
+            Lab_switch5.Font = New Font("Arial", 7)
+
+            Lab_switch2.ForeColor = Color.SteelBlue
+            Lab_switch1.ForeColor = Color.Black
+            Lab_switch3.ForeColor = Color.Black
+            Lab_switch4.ForeColor = Color.Black
+            Lab_switch5.ForeColor = Color.Black
+
+            If get_lang() = 0 Then
+                Label2.Text = vbCrLf & "Follow the necessary steps to manually configure the " & _
+                "system. Note: You'll go through only 2% of the functions of" & _
+                " this application, having acces only to the most important settings."
+
+                Lab_desc2.Text = "Click 'Next' to continue, or 'Finish' to apply the configuration settings."
+
+
+            ElseIf get_lang() = 1 Then
+
+                Label2.Text = vbCrLf & "Urmati pasii necesari pentru a configura manual acest sistem." & _
+                " NOTA:  Veti parcurge doar 2% din functiile acestei aplicatii, " & _
+                "avand acces doar la cele mai importante setari."
+
+
+                Lab_desc2.Text = "Clicati pe 'Inainte' pentru a continua, sau 'Terminare' pentru a aplica setarile curente."
+
+
+            End If
+
+            Panel4.BackgroundImage = My.Resources.mainpanel_wiz_blue
+
+
+        ElseIf TrackBar.Value = 2 Then
+            oldimage1 = New Bitmap(newimage1)
+            newimage1 = New Bitmap(My.Resources.bottom_wiz_y)
+            oldimage2 = New Bitmap(newimage2)
+            newimage2 = New Bitmap(My.Resources.mainpanel_wiz_yell)
+
+
+            Lab_switch1.Font = New Font("Arial", 7)
+            Lab_switch2.Font = New Font("Arial", 7)
+            Lab_switch3.Font = New Font("Arial", 10)
+            Lab_switch4.Font = New Font("Arial", 7)
+            Lab_switch5.Font = New Font("Arial", 7)
+
+            Lab_switch3.ForeColor = Color.FromArgb(220, 155, 3)
+            Lab_switch2.ForeColor = Color.Black
+            Lab_switch1.ForeColor = Color.Black
+            Lab_switch4.ForeColor = Color.Black
+            Lab_switch5.ForeColor = Color.Black
+
+            If get_lang() = 0 Then
+
+                Label2.Text = vbCrLf & "The changes that were made to the system WILL " & _
+                "NOT affect the visual experience (Windows theme, shadows...)." & _
+                "Also the network services won't be configured. 2329 actions " & _
+                "will be applied."
+
+                Lab_desc2.Text = "Click 'Finish' to apply the configuration settings."
+
+
+            ElseIf get_lang() = 1 Then
+
+                Label2.Text = vbCrLf & "Schimbarile efectuate sistemului NU vor afecta " & _
+                "experienta vizuala (tema Windows, umbre... ). De asemenea" & _
+                " serviciile de retea nu vor fi configurate. 2329 de actiuni " & _
+                "vor fi aplicate. "
+
+                Lab_desc2.Text = "Clicati pe 'Terminare' pentru a aplica setarile curente."
+
+            End If
+            Panel4.BackgroundImage = My.Resources.mainpanel_wiz_yell
+
+        ElseIf TrackBar.Value = 3 Then
+            oldimage1 = New Bitmap(newimage1)
+            newimage1 = New Bitmap(My.Resources.bottom_wiz_g)
+            oldimage2 = New Bitmap(newimage2)
+            newimage2 = New Bitmap(My.Resources.mainpanel_wiz_green)
+
+
+            Lab_switch1.Font = New Font("Arial", 7)
+            Lab_switch2.Font = New Font("Arial", 7)
+            Lab_switch3.Font = New Font("Arial", 7)
+            Lab_switch4.Font = New Font("Arial", 10)
+            Lab_switch5.Font = New Font("Arial", 7)
+
+
+            Lab_switch4.ForeColor = Color.FromArgb(16, 152, 16)
+            Lab_switch2.ForeColor = Color.Black
+            Lab_switch3.ForeColor = Color.Black
+            Lab_switch1.ForeColor = Color.Black
+            Lab_switch5.ForeColor = Color.Black
+
+            If get_lang() = 0 Then
+                Ch_alpha.Text = "Disable visual effects"
+                Lab_desc2.Text = "Click 'Finish' to apply the configuration settings."
+
+                Label2.Text = "Will be applied 90% of the necessary changes " & _
+                "to ensure the system a high level of performance and " & _
+                "security. Approx. 3950 actions will be submitted for execution."
+
+            ElseIf get_lang() = 1 Then
+
+                Ch_alpha.Text = "Dezactivez efectele vizuale"
+                Lab_desc2.Text = "Clicati pe 'Terminare' pentru a aplica setarile curente."
+                Label2.Text = "Vor fi aplicate 90% din modificarile necesare pentru a asigura " & _
+                "sistemului un nivel crescut de performanta si securitate." & _
+                " Aprox. 3950 de actiuni vor fi inaintate spre a fi executate."
+
+            End If
+            Panel4.BackgroundImage = My.Resources.mainpanel_wiz_green
+
+        ElseIf TrackBar.Value = 4 Then
+            oldimage1 = New Bitmap(newimage1)
+            newimage1 = New Bitmap(My.Resources.bottom_wiz_r)
+            oldimage2 = New Bitmap(newimage2)
+            newimage2 = New Bitmap(My.Resources.mainpanel_wiz3)
+
+            Lab_switch1.Font = New Font("Arial", 7)
+            Lab_switch2.Font = New Font("Arial", 7)
+            Lab_switch3.Font = New Font("Arial", 7)
+            Lab_switch4.Font = New Font("Arial", 7)
+            Lab_switch5.Font = New Font("Arial", 10)
+
+            Lab_switch5.ForeColor = Color.FromArgb(186, 37, 37)
+            Lab_switch2.ForeColor = Color.Black
+            Lab_switch3.ForeColor = Color.Black
+            Lab_switch4.ForeColor = Color.Black
+            Lab_switch1.ForeColor = Color.Black
+
+            If get_lang() = 0 Then
+                Ch_alpha.Text = "Enable Experimental engines"
+                Lab_desc2.Text = "Click 'Finish' to apply the configuration settings."
+
+                Label2.Text = "4137 actions will be applied." & _
+                " WARNING: Activating the experimental engines once with the" & _
+                " checking the box below, can cause damage to the system."
+
+            ElseIf get_lang() = 1 Then
+                Ch_alpha.Text = "Activez motoarele experimentale"
+                Lab_desc2.Text = "Clicati pe 'Terminare' pentru a aplica setarile curente."
+                Label2.Text = "4137 de actiuni vor fi aplicate." & _
+                " ATENTIE: Activarea motoarelor experimentale odata cu bifarea" & _
+                " casutei de mai jos, poate provoca daune sistemului."
+
+            End If
+
+            Panel4.BackgroundImage = My.Resources.mainpanel_wiz3
+        End If
+
+
+        RadioButton4_CheckedChanged()
+
+        ' The fade restarts only when the level actually differs from the last one shown, and only
+        ' when fadebol is set.
+        If TrackBar.Value <> trkbar_alternative_int Then
+            trkbar_alternative_int = TrackBar.Value
+            Me._fadeOpacity2 = 0
+            Me._fadeOpacity3 = 0
+            If fadebol = True Then
+                Tm_2exec32.Start()
+            End If
+        End If
+
+    End Sub
+
+    Private Sub TrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar.ValueChanged
+
+        ' Value changes go through set_text rather than calling switch_trackbar directly.
+        set_text()
+
+    End Sub
+
+    Public Function check_security() As Boolean
+        On Error Resume Next
+
+        Dim [string] As String
+        [string] = My.Application.Info.DirectoryPath & ("\")
+
+        Lab_tittle.Text = secstring
+
+        Application.DoEvents()
+
+        ' Enum member names double as file names, so renaming a security_list member changes which
+        ' file is checked. The loop stops at the first missing file.
+        For security_var As security_list = security_list.PristinePerformanceInjector To 6
+
+            Application.DoEvents()
+
+            Dim test As Boolean
+
+            If security_var = security_list.PristineService_dg3x Then
+                ' This one file lives in the dgtll32 subfolder; every other entry is looked up
+                ' directly in the application folder.
+                test = My.Computer.FileSystem.FileExists([string] & "dgtll32\" & security_var.ToString() & ".exe")
+                If test.Equals(True) = False Then
+                    MsgBox("Security violation in " & security_var.ToString(), MsgBoxStyle.Critical)
+                    Return False
+                End If
+            ElseIf security_var = security_list.pristinemdlctr Then
+                ' This entry is the only one checked as a .dll; all the others must be .exe files.
+                test = My.Computer.FileSystem.FileExists([string] & security_var.ToString() & ".dll")
+                If test.Equals(True) = False Then
+                    MsgBox("Security violation in " & security_var.ToString(), MsgBoxStyle.Critical)
+                    Return False
+                End If
+            Else
+                test = My.Computer.FileSystem.FileExists([string] & security_var.ToString() & ".exe")
+                If test.Equals(True) = False Then
+                    MsgBox("Security violation in " & security_var.ToString(), MsgBoxStyle.Critical)
+                    Return False
+                End If
+            End If
+        Next
+
+        ' The panel is enabled only after every listed file has been found.
+        Panel2.Enabled = True
+        Return True
+    End Function
+
+    Public Sub chk_sec_app_param2()
+        On Error Resume Next
+
+        Application.DoEvents()
+        If check_security() = False Then
+            MsgBox("Illegal operation. The program will close. For support, contact Tobin Varga. [err-sece54_modp_in_sys**io]", MsgBoxStyle.Critical)
+            End
+        End If
+
+        restart_wiz_02()
+
+    End Sub
+
+    Private Sub restart_wiz_02()
+        On Error Resume Next
+
+        ' finish_button is false only for the duration of this Button1_Click call, which runs with
+        ' step_wiz set to 50.
+        If step_wiz > 1 Then
+            finish_button = False
+            step_wiz = 50
+            Button1_Click()
+            finish_button = True
+            Exit Sub
+        End If
+
+        set_text()
+
+
+    End Sub
+
+#Region "prop"
+
+    ''' <summary>
+    ''' Decodes one token from the snapshot built in prop. Only "0" and "1" map to Disabled and
+    ''' Manual. Every other token, including "00", "11" and "0101", becomes Automatic. Each call
+    ''' also sets string_rezidual, which mode 3 of inherits_win32_service applies.
+    ''' </summary>
+    Private Function prepair_split(ByVal str As String) As String
+        If str = "0" Then
+            string_rezidual = "Disabled"
+            Return "Disabled"
+        ElseIf str = "1" Then
+            string_rezidual = "Manual"
+            Return "Manual"
+        ElseIf str = "00" Then
+            string_rezidual = "Automatic"
+            Return "Automatic"
+        Else
+            string_rezidual = "Automatic"
+            Return "Automatic"
+        End If
+    End Function
+
+    ''' <summary>
+    ''' sp must hold one space-separated token per serv value from SCardSvr to 73, in enum order.
+    ''' Tokens are matched to services by position only.
+    ''' </summary>
+    Private Sub tell_split(ByVal sp As String)
+        On Error Resume Next
+
+        Dim sps As Boolean = False
+        Dim ct As Integer = 0
+        Dim mls() As String
+        Dim high As String
+
+        mls = sp.Split(" ")
+
+
+        For serv_item As serv = serv.SCardSvr To 73
+            Application.DoEvents()
+            ' The progress bar advances on every other service in this pass, but on every service
+            ' in the next pass.
+            If sps = False Then
+                increase_onhost()
+                sps = True
+            Else
+                sps = False
+            End If
+            ' With isrest True, a failed change falls back to mode 3. That reapplies
+            ' string_rezidual, which prepair_split has just set for this same service.
+            change_mode(serv_item.ToString(), prepair_split(mls(ct)), False, True)
+            ct = ct + 1
+        Next
+
+        ct = 0
+
+        For serv_item As serv = serv.SCardSvr To 73
+            Application.DoEvents()
+
+            increase_onhost()
+
+            ' Only services that were Automatic in the snapshot are started again.
+            If prepair_split(mls(ct)) = "Automatic" Then
+                If serv_item = serv.Themes Or serv_item = serv.UxTuneUp Then
+                    high = serv_item.ToString()
+                    ' When cstart_themes returns False, Themes and UxTuneUp keep their restored
+                    ' mode but are not restarted.
+                    If cstart_themes() = False Then
+                        GoTo fail
+                    End If
+                End If
+                string_rezidual = "Automatic"
+                ' Mode 3 must run before mode 2 so that a service still Disabled has its start
+                ' mode set before the start attempt.
+                inherits_win32_service(serv_item.ToString(), 3)
+                inherits_win32_service(serv_item.ToString(), 2)
+            End If
+
+fail:
+            ct = ct + 1
+
+        Next
+
+
+        ' grade must be 2 before the calls below, because modes 0 and 1 of inherits_win32_service
+        ' and prop read it. With grade 2, mode 1 on defragsvc stops the service if it is running.
+        grade = 2
+
+
+        change_mode("wscsvc", "Automatic", False, False)
+
+        change_mode("Skype C2C Service", "Automatic", False, False)
+
+        change_mode("defragsvc", "Manual", False, False)
+
+        inherits_win32_service("wscsvc", 2)
+        inherits_win32_service("Skype C2C Service", 2)
+        inherits_win32_service("defragsvc", 1)
+
+        configure_timings(False)
+
+        theme_config(False)
+
+        ' Forces the progress display into its last stage regardless of the percentage reached.
+        wpctro.puff = 6
+        wpctro.increase_progressbar()
+
+
+    End Sub
+
+    Private Function cstart_themes() As Boolean
+        ' Level 4 never restarts themes. Level 3 restarts them unless ch_alpha_rect2 is set, and
+        ' level 1 unless ch19 is set. All other levels return True.
+        If TrackBar.Value = 4 Then
+            Return False
+        ElseIf TrackBar.Value = 3 Then
+            If My.Settings.ch_alpha_rect2 = True Then
+                Return False
+            Else
+                Return True
+            End If
+        ElseIf TrackBar.Value = 1 Then
+            If My.Settings.ch19 = True Then
+                Return False
+            Else
+                Return True
+            End If
+        ElseIf TrackBar.Value = 0 Then
+            If My.Settings.ch_alpha_rect2 = True Then
+                Return True
+            Else
+                Return True
+            End If
+        Else
+            Return True
+        End If
+
+    End Function
+
+
+    ''' <summary>
+    ''' With config False, this lowers the start mode of one service according to grade. With config
+    ''' True, it backs up and snapshots the start modes of every serv value.
+    ''' </summary>
+    Private Sub prop(ByVal iobit As String, ByVal config As Boolean)
+
+        If config = False Then
+            Try
+
+                Dim objServItems As ManagementObject
+                Dim objPath As ManagementPath
+                Dim str = "Win32_Service.Name='" & iobit & "'"
+
+                objPath = New ManagementPath(str)
+                objServItems = New ManagementObject(objPath)
+
+                settsrg = objServItems("StartMode").ToString
+
+                ' WMI reports "Auto" for automatic services. ChangeStartMode, however, expects
+                ' "Automatic", "Manual" or "Disabled".
+                If settsrg = "Auto" Then
+                    If grade = 2 Then
+                        change_mode(iobit, "Disabled", False, False)
+                        inherits_win32_service(iobit, 1)
+                    Else
+                        change_mode(iobit, "Manual", False, False)
+                    End If
+
+                ElseIf settsrg = "Manual" Then
+                    If grade = 2 Then
+                        change_mode(iobit, "Disabled", False, False)
+                    End If
+                Else
+                    change_mode(iobit, "Disabled", False, False)
+                    inherits_win32_service(iobit, 1)
+                End If
+
+            Catch e As Exception
+
+                ' If the WMI object cannot be read, mode 0 is tried instead. It applies the same
+                ' grade rules through a query, which matches nothing for an unknown name.
+                inherits_win32_service(iobit, 0)
+
+            End Try
+        Else
+
+
+            backup_reg32(False)
+
+
+            ' The snapshot is taken only when the wizard has not finished or either check_avail
+            ' call fails.
+            If My.Settings.finished = False Or check_avail(True) = False Or check_avail(False) = False Then
+
+                Dim ct2 = 0
+
+                s = ""
+
+                For serv_item As serv = serv.SCardSvr To 73
+                    test = serv_item.ToString()
+                    Application.DoEvents()
+
+                    Try
+                        Dim objServItems As ManagementObject
+                        Dim objPath As ManagementPath
+                        Dim str = "Win32_Service.Name='" & serv_item.ToString() & "'"
+
+                        objPath = New ManagementPath(str)
+                        objServItems = New ManagementObject(objPath)
+
+                        settsrg = objServItems("StartMode").ToString
+
+                        ' Example encoding: Disabled, Auto, Manual produces "0 00 1 ". Every token
+                        ' is followed by a space, including the last.
+                        If settsrg = "Disabled" Then
+                            settsrg = "0"
+                        ElseIf settsrg = "Manual" Then
+                            settsrg = "1"
+                        ElseIf settsrg = "Auto" Then
+                            settsrg = "00"
+                        Else
+                            settsrg = "11"
+                        End If
+                        s = s & settsrg & " "
+
+                        ct2 = ct2 + 1
+
+                    Catch ex As ManagementException
+                        ' A service that cannot be read still gets a token. This keeps positions
+                        ' aligned with the enum, and tell_split restores such a service as
+                        ' Automatic.
+                        settsrg = "0101"
+                        s = s & settsrg & " "
+                        ct2 = ct2 + 1
+                    End Try
+
+                Next
+                ' The string is saved to settings before set_key receives it.
+                My.Settings.s = s
+
+                My.Settings.Save()
+
+                Call set_key(My.Settings.s, True)
+
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub change_mode(ByVal iochar As String, ByVal mode As String, ByVal reconfig As Boolean, isrest As Boolean)
+        ' When reconfig is True, WMI is not touched at all and mode is ignored.
+        If reconfig = False Then
+            Try
+                Dim objServItems As ManagementObject
+                Dim objPath As ManagementPath
+                Dim str = "Win32_Service.Name='" & iochar & "'"
+
+                objPath = New ManagementPath(str)
+                objServItems = New ManagementObject(objPath)
+
+                Dim controlsArray As Object() = New Object(0) {}
+
+                controlsArray(0) = mode
+
+                objServItems.InvokeMethod("ChangeStartMode", controlsArray)
+
+            Catch e As Exception
+
+                ' On failure, a restore falls back to mode 3 (string_rezidual). Any other change
+                ' falls back to mode 0, which applies the grade rules.
+                If isrest = False Then
+                    inherits_win32_service(iochar, 0)
+                Else
+                    inherits_win32_service(iochar, 3)
+                End If
+
+            End Try
+        Else
+            check_param_ini(False)
+        End If
+    End Sub
+
+
+    ''' <summary>
+    ''' toff23 selects the action. 0 lowers the start mode and stops the service when grade is 2. 1
+    ''' only stops it when grade is 2. 2 starts it if it is Stopped. 3 sets the start mode to
+    ''' string_rezidual. Any other value does nothing.
+    ''' </summary>
+    Public Sub inherits_win32_service(ByVal iobit As String, ByVal toff23 As Integer)
+        On Error Resume Next
+
+        Dim objStartup As Object
+        Dim objConfig As Object
+        Dim objService As Object
+        Dim strComputer As String
+
+        strComputer = "."
+        ' Late-bound WMI calls that go through the local root\cimv2 namespace.
+        objStartup = GetObject("winmgmts:\\" & strComputer & "\root\cimv2")
+
+        objConfig = objStartup.ExecQuery( _
+            "Select * from Win32_Service where Name = '" _
+            & iobit & "'")
+        For Each objService In objConfig
+            Application.DoEvents()
+
+            If toff23 = 0 Then
+                If grade = 2 Then
+                    If objService.State = "Running" Then
+                        objService.StopService()
+                    End If
+                End If
+
+                If objService.StartMode = "Auto" Then
+                    ' At grade 1, Auto becomes Manual. At any other grade, Auto becomes Disabled.
+                    If grade = 1 Then
+                        objService.ChangeStartMode("Manual")
+                    Else
+                        objService.ChangeStartMode("Disabled")
+                    End If
+                ElseIf objService.startmode = "Manual" Then
+                    If grade = 2 Then
+                        objService.ChangeStartMode("Disabled")
+                    End If
+                Else
+                    objService.ChangeStartMode("Disabled")
+                End If
+
+            ElseIf toff23 = 1 Then
+                If grade = 2 Then
+                    If objService.State = "Running" Then
+                        objService.StopService()
+                    End If
+                End If
+            ElseIf toff23 = 2 Then 'start service
+                If objService.State = "Stopped" Then
+                    objService.StartService()
+                End If
+            ElseIf toff23 = 3 Then 'restore service
+                objService.ChangeStartMode(string_rezidual)
+            End If
+        Next
+    End Sub
+
+    Private Sub increase_onhost()
+
+        On Error Resume Next
+
+        ' Example: with uf = 15 and c = 2, reaching 32 falls in the band above 30 and up to 45, so
+        ' puff becomes 2.
+        percenthost1 = percenthost1 + c
+
+        wpctro.percent = percenthost1
+
+        If percenthost1 <= uf Then
+            wpctro.puff = 0
+        ElseIf percenthost1 > uf And percenthost1 <= uf * 2 Then
+            wpctro.puff = 1
+        ElseIf percenthost1 > uf * 2 And percenthost1 <= uf * 3 Then
+            wpctro.puff = 2
+        ElseIf percenthost1 > uf * 3 And percenthost1 <= uf * 4 Then
+            wpctro.puff = 3
+        ElseIf percenthost1 > uf * 4 And percenthost1 <= uf * 5 Then
+            wpctro.puff = 4
+        ElseIf percenthost1 > uf * 5 And percenthost1 <= uf * 6 Then
+            wpctro.puff = 5
+        ElseIf percenthost1 > (uf * 5) And percenthost1 <= 100 Then
+            wpctro.puff = 6
+        End If
+
+        ' The bar stops advancing once the accumulated percentage passes 100, although puff is
+        ' still updated.
+        If percenthost1 <= 100 Then
+            wpctro.increase_progressbar()
+        End If
+
+    End Sub
+
+#End Region
+
+End Class
