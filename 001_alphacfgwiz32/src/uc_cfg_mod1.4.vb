@@ -184,6 +184,10 @@ sk:
         go_web(wsite)
     End Sub
 
+    Public Sub PictureBox2_Click()
+        go_web(wsite)
+    End Sub
+
     ''' <summary>
     ''' Maps the current step to one stored choice: steps 2 to 21 map to ch1 to ch20. The fixed step
     ''' numbers are tested first, so the two branches relative to step_wiz_n are reached only when
@@ -593,6 +597,28 @@ sk:     If get_lang() = 0 Then
             Exit Function
         End If
     End Function
+
+    ''' <summary>
+    ''' Stores the option box where load_rect_settings reads it back: ch_alpha_rect1 at level 4
+    ''' (experimental engines), ch_alpha_rect2 at level 3 (visual effects).
+    ''' </summary>
+    Private Sub Ch_alpha_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ch_alpha.CheckedChanged
+        If TrackBar.Value = 4 Then
+            My.Settings.ch_alpha_rect1 = Ch_alpha.Checked
+        ElseIf TrackBar.Value = 3 Then
+            My.Settings.ch_alpha_rect2 = Ch_alpha.Checked
+        End If
+        My.Settings.Save()
+    End Sub
+
+    ''' <summary>
+    ''' The step caption takes the wizard back to its first page, as the Start Page button does.
+    ''' </summary>
+    Private Sub Lab_step_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_step.Click
+        step_wiz = 0
+        go_next()
+        step_wiz_n = 2
+    End Sub
 
 #End Region
 

@@ -262,6 +262,49 @@ Partial Public Class uc_cfg_mod1
 
     End Sub
 
+    ''' <summary>
+    ''' Each tick of the fade that switch_trackbar starts raises both opacities and repaints the two
+    ''' panels; at full opacity the timer stops.
+    ''' </summary>
+    Private Sub Tm_2exec32_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tm_2exec32.Tick
+        _fadeOpacity2 = Math.Min(1.0!, _fadeOpacity2 + 0.1!)
+        _fadeOpacity3 = Math.Min(1.0!, _fadeOpacity3 + 0.1!)
+        If _fadeOpacity2 >= 1.0! AndAlso _fadeOpacity3 >= 1.0! Then
+            Tm_2exec32.Stop()
+        End If
+        Panel2.Invalidate()
+        Panel4.Invalidate()
+    End Sub
+
+    Private Sub Panel2_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Panel2.Paint
+        paint_fade(e.Graphics, Panel2, oldimage1, newimage1, _fadeOpacity2)
+    End Sub
+
+    Private Sub Panel4_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Panel4.Paint
+        paint_fade(e.Graphics, Panel4, oldimage2, newimage2, _fadeOpacity3)
+    End Sub
+
+    ''' <summary>
+    ''' Draws the old image and the new one over it at the given opacity, laid out as the panel lays
+    ''' out its background. While either image is Nothing the panel keeps its own background.
+    ''' </summary>
+    Private Sub paint_fade(ByVal g As Graphics, ByVal pan As Panel, ByVal old_img As Bitmap, ByVal new_img As Bitmap, ByVal opacity As Single)
+        If old_img Is Nothing OrElse new_img Is Nothing Then
+            Exit Sub
+        End If
+        Dim rect As Rectangle = New Rectangle(Point.Empty, new_img.Size)
+        If pan.BackgroundImageLayout = ImageLayout.Stretch Then
+            rect = pan.ClientRectangle
+        End If
+        g.DrawImage(old_img, rect)
+        Dim matrix As New Imaging.ColorMatrix()
+        matrix.Matrix33 = opacity
+        Using attributes As New Imaging.ImageAttributes()
+            attributes.SetColorMatrix(matrix)
+            g.DrawImage(new_img, rect, 0, 0, new_img.Width, new_img.Height, GraphicsUnit.Pixel, attributes)
+        End Using
+    End Sub
+
     Public Function check_security() As Boolean
         On Error Resume Next
 
@@ -718,6 +761,127 @@ fail:
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' Carries out the choice of the wizard while the progress window shows it. Slider 0 restores:
+    ''' the original configuration with rb_1_o, the code typed in the restore panel with rb_2_oc.
+    ''' Slider 1 to 4 backs up and snapshots the services, lowers those of the level by grade, and
+    ''' records the level as finished.
+    ''' </summary>
+    Public Sub stop_serv_full()
+        percenthost1 = 0
+        uf = 100 \ 6
+        c = 1
+        wpctro.buttbool = False
+        wpctro.Show()
+
+        If TrackBar.Value = 0 AndAlso rest_pan.rb_1_o.Checked Then
+            restore()
+        Else
+            If TrackBar.Value = 0 Then
+                tell_split(rest_pan.tb_ckey.Text)
+            Else
+                prop("", True)
+                ' The backup and the snapshot fill the bar up to where each serv value adds c, so
+                ' it ends with the last one.
+                percenthost1 = 100 - 74 * c
+
+                ' Grade 2 disables and stops: at level 4 with the experimental engines, and at
+                ' custom with its experimental engines step (ch21).
+                grade = 1
+                If (TrackBar.Value = 4 AndAlso My.Settings.ch_alpha_rect1) OrElse (TrackBar.Value = 1 AndAlso My.Settings.ch21) Then
+                    grade = 2
+                End If
+                ' Visual effects go off at level 4, at level 3 with its option box, and at custom
+                ' with step 19 (ch19).
+                Dim effects As Boolean = TrackBar.Value = 4 OrElse (TrackBar.Value = 3 AndAlso My.Settings.ch_alpha_rect2) OrElse (TrackBar.Value = 1 AndAlso My.Settings.ch19)
+
+                For serv_item As serv = serv.SCardSvr To 73
+                    Application.DoEvents()
+                    increase_onhost()
+                    Dim lower As Boolean = True
+                    If serv_item = serv.Themes OrElse serv_item = serv.UxTuneUp Then
+                        lower = effects
+                    ElseIf TrackBar.Value = 1 Then
+                        ' Custom: the box of the service's own step (ch1 to ch11, ch13 to ch18, as
+                        ' step 12 names no service), and ch20 for the services without a step.
+                        lower = If(serv_item > serv.UxTuneUp, My.Settings.ch20, My.Settings("ch" & (serv_item + If(serv_item < serv.RDSessMgr, 1, 2))))
+                    ElseIf TrackBar.Value = 2 Then
+                        ' Minimal Impact leaves the network services alone.
+                        lower = serv_item <> serv.LmHosts AndAlso serv_item <> serv.WZCSVC AndAlso serv_item <> serv.Browser
+                    End If
+                    If lower Then
+                        prop(serv_item.ToString(), False)
+                    End If
+                Next
+
+                If effects Then
+                    theme_config(True)
+                End If
+                If TrackBar.Value >= 3 Then
+                    configure_timings(True)
+                End If
+            End If
+
+            setup_settings_executive(True)
+            My.Settings.finished = True
+            My.Settings.Save()
+        End If
+
+        wpctro.buttbool = True
+        wpctro.increase_progressbar()
+    End Sub
+
+    ''' <summary>
+    ''' Brings back the configuration of the stored snapshot (check_param_ini hands it to tell_split)
+    ''' and clears the finished state.
+    ''' </summary>
+    Public Sub restore()
+        check_param_ini(False)
+        reset_app(True)
+    End Sub
+
+    ''' <summary>
+    ''' The services that the wizard manages: first those of the custom steps in step order, then
+    ''' UxTuneUp, which goes with Themes, and the two that a restore puts back to Windows' defaults.
+    ''' prop and tell_split walk the values 0 to 73.
+    ''' </summary>
+    Public Enum serv
+        SCardSvr
+        LmHosts
+        RemoteRegistry
+        ERSvc
+        WZCSVC
+        ClipSrv
+        Alerter
+        Browser
+        FastUserSwitchingCompatibility
+        Messenger
+        mnmsrvc
+        RDSessMgr
+        TlntSvr
+        Spooler
+        srservice
+        helpsvc
+        wuauserv
+        Themes
+        UxTuneUp
+        wscsvc
+        defragsvc
+    End Enum
+
+    ''' <summary>
+    ''' The product's files that check_security looks for beside the program, by these names.
+    ''' </summary>
+    Public Enum security_list
+        PristinePerformanceInjector
+        PristineService_dg3x
+        pristinemdlctr
+        alphacfgwiz32
+        PristineRReg32p
+        PristineUpdater
+        PristineUninstaller
+    End Enum
 
 #End Region
 
