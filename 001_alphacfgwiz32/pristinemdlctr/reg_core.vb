@@ -12,7 +12,7 @@ Public Module reg_core
     ''' </summary>
     Public Sub backup_reg32(ByVal wait As Boolean)
         On Error Resume Next
-        Dim file As String = System.Windows.Forms.Application.StartupPath & "\AlphaCfg_Services_backup.reg"
+        Dim file As String = AppDomain.CurrentDomain.BaseDirectory & "AlphaCfg_Services_backup.reg"
         Shell("regedit.exe /s /e " + Chr(34) + file + Chr(34) + " " + Chr(34) + "HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services" + Chr(34), AppWinStyle.Hide, wait)
     End Sub
 
