@@ -138,29 +138,35 @@ Public Module reg
 End Module
 
 ''' <summary>
-''' Answers the program's modal dialogs from the test: while the action runs, a timer takes the
-''' dialog on top and clicks its button whose caption is one of the answers, or else closes it.
+''' Answers the program's modal dialogs from the test: while the action runs, a timer takes each
+''' new dialog on top and clicks its button whose caption is one of the answers, or else closes it.
+''' The click is posted, so that the timer goes on answering the dialogs that the click opens.
+''' Gives the titles of the dialogs that it answered.
 ''' </summary>
 Public Module dialogs
-    Public Sub answering(ByVal answers As String(), ByVal action As Action)
+    Public Function answering(ByVal answers As String(), ByVal action As Action) As List(Of String)
+        Dim titles As New List(Of String)
+        Dim seen As New HashSet(Of Form)
         Using timer As New Timer()
             timer.Interval = 100
             AddHandler timer.Tick, Sub()
                                        Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-                                       If top Is Nothing Then
+                                       If top Is Nothing OrElse Not seen.Add(top) Then
                                            Exit Sub
                                        End If
+                                       titles.Add(top.Text)
                                        Dim button As Button = all_controls(top).OfType(Of Button)().FirstOrDefault(Function(b) answers.Contains(b.Text.Replace("&", "")))
                                        If button Is Nothing Then
-                                           top.Close()
+                                           top.BeginInvoke(New Action(AddressOf top.Close))
                                        Else
-                                           button.PerformClick()
+                                           top.BeginInvoke(New Action(AddressOf button.PerformClick))
                                        End If
                                    End Sub
             timer.Start()
             action()
         End Using
-    End Sub
+        Return titles
+    End Function
 
     Private Function all_controls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(all_controls(c)))
