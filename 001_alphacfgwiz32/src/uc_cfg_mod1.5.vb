@@ -769,67 +769,61 @@ fail:
     ''' records the level as finished.
     ''' </summary>
     Public Sub stop_serv_full()
-        percenthost1 = 0
-        uf = 100 \ 6
-        c = 1
-        wpctro.buttbool = False
-        wpctro.Show()
-
         If TrackBar.Value = 0 AndAlso rest_pan.rb_1_o.Checked Then
             restore()
-        Else
-            If TrackBar.Value = 0 Then
-                tell_split(rest_pan.tb_ckey.Text)
-            Else
-                prop("", True)
-                ' The backup and the snapshot fill the bar up to where each serv value adds c, so
-                ' it ends with the last one.
-                percenthost1 = 100 - 74 * c
-
-                ' Grade 2 disables and stops: at level 4 with the experimental engines, and at
-                ' custom with its experimental engines step (ch21).
-                grade = 1
-                If (TrackBar.Value = 4 AndAlso My.Settings.ch_alpha_rect1) OrElse (TrackBar.Value = 1 AndAlso My.Settings.ch21) Then
-                    grade = 2
-                End If
-                ' Visual effects go off at level 4, at level 3 with its option box, and at custom
-                ' with step 19 (ch19).
-                Dim effects As Boolean = TrackBar.Value = 4 OrElse (TrackBar.Value = 3 AndAlso My.Settings.ch_alpha_rect2) OrElse (TrackBar.Value = 1 AndAlso My.Settings.ch19)
-
-                For serv_item As serv = serv.SCardSvr To 73
-                    Application.DoEvents()
-                    increase_onhost()
-                    Dim lower As Boolean = True
-                    If serv_item = serv.Themes OrElse serv_item = serv.UxTuneUp Then
-                        lower = effects
-                    ElseIf TrackBar.Value = 1 Then
-                        ' Custom: the box of the service's own step (ch1 to ch11, ch13 to ch18, as
-                        ' step 12 names no service), and ch20 for the services without a step.
-                        lower = If(serv_item > serv.UxTuneUp, My.Settings.ch20, My.Settings("ch" & (serv_item + If(serv_item < serv.RDSessMgr, 1, 2))))
-                    ElseIf TrackBar.Value = 2 Then
-                        ' Minimal Impact leaves the network services alone.
-                        lower = serv_item <> serv.LmHosts AndAlso serv_item <> serv.WZCSVC AndAlso serv_item <> serv.Browser
-                    End If
-                    If lower Then
-                        prop(serv_item.ToString(), False)
-                    End If
-                Next
-
-                If effects Then
-                    theme_config(True)
-                End If
-                If TrackBar.Value >= 3 Then
-                    configure_timings(True)
-                End If
-            End If
-
-            setup_settings_executive(True)
-            My.Settings.finished = True
-            My.Settings.Save()
+            Exit Sub
         End If
 
-        wpctro.buttbool = True
-        wpctro.increase_progressbar()
+        show_progress(False)
+        If TrackBar.Value = 0 Then
+            tell_split(rest_pan.tb_ckey.Text)
+        Else
+            prop("", True)
+            ' The backup and the snapshot fill the bar up to where each serv value adds c, so
+            ' it ends with the last one.
+            percenthost1 = 100 - 74 * c
+
+            ' Grade 2 disables and stops: at level 4 with the experimental engines, and at
+            ' custom with its experimental engines step (ch21).
+            grade = 1
+            If (TrackBar.Value = 4 AndAlso My.Settings.ch_alpha_rect1) OrElse (TrackBar.Value = 1 AndAlso My.Settings.ch21) Then
+                grade = 2
+            End If
+            ' Visual effects go off at level 4, at level 3 with its option box, and at custom
+            ' with step 19 (ch19).
+            Dim effects As Boolean = TrackBar.Value = 4 OrElse (TrackBar.Value = 3 AndAlso My.Settings.ch_alpha_rect2) OrElse (TrackBar.Value = 1 AndAlso My.Settings.ch19)
+
+            For serv_item As serv = serv.SCardSvr To 73
+                Application.DoEvents()
+                increase_onhost()
+                Dim lower As Boolean = True
+                If serv_item = serv.Themes OrElse serv_item = serv.UxTuneUp Then
+                    lower = effects
+                ElseIf TrackBar.Value = 1 Then
+                    ' Custom: the box of the service's own step (ch1 to ch11, ch13 to ch18, as
+                    ' step 12 names no service), and ch20 for the services without a step.
+                    lower = If(serv_item > serv.UxTuneUp, My.Settings.ch20, My.Settings("ch" & (serv_item + If(serv_item < serv.RDSessMgr, 1, 2))))
+                ElseIf TrackBar.Value = 2 Then
+                    ' Minimal Impact leaves the network services alone.
+                    lower = serv_item <> serv.LmHosts AndAlso serv_item <> serv.WZCSVC AndAlso serv_item <> serv.Browser
+                End If
+                If lower Then
+                    prop(serv_item.ToString(), False)
+                End If
+            Next
+
+            If effects Then
+                theme_config(True)
+            End If
+            If TrackBar.Value >= 3 Then
+                configure_timings(True)
+            End If
+        End If
+
+        setup_settings_executive(True)
+        My.Settings.finished = True
+        My.Settings.Save()
+        show_progress(True)
     End Sub
 
     ''' <summary>
@@ -837,8 +831,25 @@ fail:
     ''' and clears the finished state.
     ''' </summary>
     Public Sub restore()
+        show_progress(False)
         check_param_ini(False)
         reset_app(True)
+        show_progress(True)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the progress window: at the start of the work with the bar at 0 and its button unusable,
+    ''' at the end with its button usable.
+    ''' </summary>
+    Private Sub show_progress(ByVal done As Boolean)
+        If Not done Then
+            percenthost1 = 0
+            uf = 100 \ 6
+            c = 1
+        End If
+        wpctro.buttbool = done
+        wpctro.Show()
+        wpctro.increase_progressbar()
     End Sub
 
     ''' <summary>

@@ -179,6 +179,14 @@ Public Class wizard_tests
     End Sub
 
     <Fact>
+    Public Sub security_check_refuses_where_the_products_files_are_absent()
+        Dim passed As Boolean = True
+        Dim answered As List(Of String) = dialogs.answering({"OK"}, Sub() passed = wizard.check_security())
+        Assert.False(passed)
+        Assert.Single(answered)
+    End Sub
+
+    <Fact>
     Public Sub option_box_keeps_its_choice_per_level()
         wizard.TrackBar.Value = 4
         wizard.Ch_alpha.Checked = True
