@@ -7,6 +7,10 @@ Imports Microsoft.Win32
 
 Namespace System.Management
 
+    Friend Module service_table
+        Public Const services_key As String = "SYSTEM\CurrentControlSet\Services\"
+    End Module
+
     Public Class ManagementException
         Inherits Exception
 
@@ -55,7 +59,7 @@ Namespace System.Management
         End Sub
 
         Private Function service_key() As RegistryKey
-            service_key = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\" & name, True)
+            service_key = Registry.LocalMachine.OpenSubKey(services_key & name, True)
             If service_key Is Nothing Then Throw New ManagementException("Not found: Win32_Service " & name)
         End Function
 
@@ -120,7 +124,7 @@ Namespace System.Management
         Public Function ExecQuery(ByVal query As String) As Object
             Dim found As New Collections.Generic.List(Of ManagementObject)
             Dim name As String = query.Split("'"c)(1)
-            Using key As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\" & name)
+            Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(services_key & name)
                 If key IsNot Nothing Then
                     found.Add(New ManagementObject(New ManagementPath("Win32_Service.Name='" & name & "'")))
                 End If
