@@ -12,6 +12,10 @@ Public Class wizard_tests
 
     Const services As String = "HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\"
     Const config_key As String = "HKEY_LOCAL_MACHINE\SOFTWARE\PristinePerformanceInjector"
+    ' Where configure_timings and theme_config write.
+    Const control As String = "HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control"
+    Const desktop As String = "HKEY_CURRENT_USER\Control Panel\Desktop"
+    Const visual_effects As String = "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects"
     ' The seeded services: start mode (2 Auto, 3 Manual, 4 Disabled) and whether each runs.
     Shared ReadOnly seeded As serv() = {serv.SCardSvr, serv.LmHosts, serv.RemoteRegistry, serv.Spooler, serv.Themes, serv.wscsvc}
     Shared ReadOnly seeded_start As Integer() = {2, 2, 3, 2, 2, 2}
@@ -23,8 +27,7 @@ Public Class wizard_tests
     Public Sub New()
         kept = New kept_state(settings, (From s In seeded Select services & s.ToString()).Concat({config_key,
             "HKEY_LOCAL_MACHINE\SOFTWARE\Pristine", "HKEY_CURRENT_USER\SOFTWARE\Pristine Performance Injector",
-            "HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control", "HKEY_CURRENT_USER\Control Panel\Desktop",
-            "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects"}).ToArray())
+            control, desktop, visual_effects}).ToArray())
         reg.delete(config_key)
         For n As Integer = 0 To seeded.Length - 1
             reg.put(services & seeded(n).ToString(), "Start", seeded_start(n))
@@ -76,8 +79,8 @@ Public Class wizard_tests
         Assert.Contains(settings.s, IO.File.ReadAllText(program_file("Configuration_code.txt")))
         Assert.True(settings.finished)
         ' The faster timings from level 3, visual effects off at level 4.
-        Assert.Equal(level >= 3, reg.read("HKEY_CURRENT_USER\Control Panel\Desktop", "MenuShowDelay") = "0")
-        Assert.Equal(level = 4, reg.read("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects", "VisualFXSetting") = 2)
+        Assert.Equal(level >= 3, reg.read(desktop, "MenuShowDelay") = "0")
+        Assert.Equal(level = 4, reg.read(visual_effects, "VisualFXSetting") = 2)
         Dim progress As pristinemdlctr.proc_diag = field("wpctro")
         Assert.Equal({100, 6}, {progress.percent, progress.puff})
         Assert.True(progress.buttbool)
@@ -95,7 +98,7 @@ Public Class wizard_tests
 
         Assert.Equal("4 2 3 2 4 2", starts())
         Assert.Equal("Stopped", reg.read(services & "SCardSvr", "State"))
-        Assert.Equal(2, reg.read("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects", "VisualFXSetting"))
+        Assert.Equal(2, reg.read(visual_effects, "VisualFXSetting"))
         Assert.Equal("1", reg.read(config_key, "acfg_initmod1_param"))
         Assert.True(settings.finished)
     End Sub
@@ -114,7 +117,7 @@ Public Class wizard_tests
 
         Assert.Equal(String.Join(" ", seeded_start), starts())
         Assert.Equal("Running", reg.read(services & "Spooler", "State"))
-        Assert.Equal("20000", reg.read("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control", "WaitToKillServiceTimeout"))
+        Assert.Equal("20000", reg.read(control, "WaitToKillServiceTimeout"))
         Assert.False(settings.finished)
         Assert.Null(reg.read(config_key, "acfg_initmod1_param"))
     End Sub
