@@ -45,16 +45,19 @@ Public Class frm_backup
     End Sub
 
     Sub RegeditExport(ByVal sKey As String, ByVal sFilename As String)
-        On Error Resume Next
-        ' Chr(34) quotes the file and key so paths with spaces stay one argument. Shell is called
-        ' without waiting, so each export starts before the previous one ends. Errors stop here
-        ' and never reach the caller's Catch.
-        Shell("regedit.exe /s /e " + Chr(34) + sFilename + Chr(34) + " " + Chr(34) + sKey + Chr(34), AppWinStyle.Hide)
+        ' Chr(34) quotes the file and key so paths with spaces stay one argument. Each export ends
+        ' before the next one starts, and a failed start or export reaches the caller's Catch.
+        With Process.Start(New ProcessStartInfo("regedit.exe", "/s /e " + Chr(34) + sFilename + Chr(34) + " " + Chr(34) + sKey + Chr(34)) With {.UseShellExecute = False})
+            .WaitForExit()
+            If .ExitCode <> 0 Then Throw New Exception("regedit.exe exit code " & .ExitCode)
+        End With
     End Sub
 
     Sub RegeditImport(ByVal sFilename As String)
-        On Error Resume Next
-        Shell("regedit.exe /s /c " + Chr(34) + sFilename + Chr(34), AppWinStyle.Hide)
+        With Process.Start(New ProcessStartInfo("regedit.exe", "/s /c " + Chr(34) + sFilename + Chr(34)) With {.UseShellExecute = False})
+            .WaitForExit()
+            If .ExitCode <> 0 Then Throw New Exception("regedit.exe exit code " & .ExitCode)
+        End With
     End Sub
 
     ''' <summary>
@@ -83,7 +86,8 @@ Public Class frm_backup
     End Sub
 
     Private Sub check_dir()
-        ' A failed Create is ignored, so later regedit writes to the missing folder go unreported.
+        ' A failed Create is ignored here: regedit's export to the missing folder then fails, and
+        ' that is reported.
         On Error Resume Next
         Dim new_dir As New IO.DirectoryInfo(saved_loc)
         If new_dir.Exists = False Then

@@ -25,17 +25,6 @@ Public Class registry_repair_tests
         End If
     End Sub
 
-    ''' <summary>
-    ''' Waits for what regedit, started without waiting, does in processes of its own.
-    ''' </summary>
-    Private Function within_a_minute(ByVal done As Func(Of Boolean)) As Boolean
-        Dim until As Date = Date.Now.AddMinutes(1)
-        Do Until done() OrElse Date.Now > until
-            Threading.Thread.Sleep(200)
-        Loop
-        Return done()
-    End Function
-
     Private Function backup_file(ByVal node As Integer) As String
         Return IO.Path.Combine(backups, "Registry", "PristineRegistryRepair_RegBackupFile_node" & node & ".reg")
     End Function
@@ -46,14 +35,30 @@ Public Class registry_repair_tests
 
         Dim answered As List(Of String) = dialogs.answering({"Save Backup", "OK"}, AddressOf main.preg.Button1.PerformClick)
         Assert.Contains("Manage Registry Backup", answered)
-        Assert.True(within_a_minute(Function() IO.File.Exists(backup_file(5)) AndAlso IO.File.ReadAllText(backup_file(5)).Contains("""kept""=""before""")))
+        ' Done comes once every file is written.
+        Assert.Contains("""kept""=""before""", IO.File.ReadAllText(backup_file(5)))
         For Each file As String In Enumerable.Range(1, 5).Select(AddressOf backup_file)
-            Assert.True(within_a_minute(Function() IO.File.Exists(file) AndAlso IO.File.ReadAllText(file).StartsWith("Windows Registry Editor Version 5.00")))
+            Assert.StartsWith("Windows Registry Editor Version 5.00", IO.File.ReadAllText(file))
         Next
 
         reg.put(probe, "kept", "after")
         dialogs.answering({"Load Backup", "OK"}, AddressOf main.preg.Button1.PerformClick)
-        Assert.True(within_a_minute(Function() "before".Equals(reg.read(probe, "kept"))))
+        Assert.Equal("before", reg.read(probe, "kept"))
+    End Sub
+
+    <Fact>
+    Public Sub load_backup_without_a_saved_backup_reports_the_failure()
+        If IO.Directory.Exists(backups) Then
+            IO.Directory.Delete(backups, True)
+        End If
+        Dim backup As New frm_backup()
+        backup.Show()
+
+        Assert.Single(dialogs.answering({"OK"}, AddressOf backup.Button2.PerformClick))
+        ' The error message, where Done would have closed the form.
+        Assert.False(backup.IsDisposed)
+        Assert.Equal("Manage Registry Backup", backup.Text)
+        backup.Close()
     End Sub
 
     <Fact>

@@ -1,5 +1,5 @@
 ' Stand-in for Windows' Registry Editor (regedit.exe), which this machine lacks. It serves the two
-' command lines that Registry Repair's backup and the wizard's service backup run through Shell:
+' command lines that Registry Repair's backup and the wizard's service backup run:
 '   regedit.exe /s /e "file" "KEY"   exports KEY with all its subkeys and values into a .reg file
 '   regedit.exe /s /c "file"         imports such a file
 ' It works on Mono's registry, in regedit's text format: the header line, [key] lines, then
