@@ -5,8 +5,9 @@ Public Class Form1
     Public cfg As New uc_cfg_mod1
 
     Private Sub Form1_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
-        ' Blocks until the dialog closes.
+        ' Blocks until the dialog closes. Cancelled, the click does not go on into context help.
         about_help.ShowDialog()
+        e.Cancel = True
         Me.Refresh()
 
         Me.Cursor = Cursors.Default

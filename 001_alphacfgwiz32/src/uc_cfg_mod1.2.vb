@@ -9,12 +9,14 @@ Partial Public Class uc_cfg_mod1
     Public WithEvents Pan_parent As System.Windows.Forms.Panel
 
     ''' <summary>
-    ''' Both keys are opened writable. A missing key leaves the field Nothing without an error, so
-    ''' callers fail later on regKey1.ToString and catch it there. Only an exception here, such as
-    ''' denied write access, starts the key creation.
+    ''' Both keys are opened writable, and those opened before are closed. A missing key leaves the
+    ''' field Nothing without an error, so callers fail later on regKey1.ToString and catch it
+    ''' there. Only an exception here, such as denied write access, starts the key creation.
     ''' </summary>
     Private Sub validate_data1_reg32()
         Try 'Setting RegistryKey.
+            If regKey1 IsNot Nothing Then regKey1.Close()
+            If regKey2 IsNot Nothing Then regKey2.Close()
             regKey1 = Registry.LocalMachine.OpenSubKey("SOFTWARE\PristinePerformanceInjector", True)
             regKey2 = Registry.LocalMachine.OpenSubKey("SOFTWARE\Pristine", True)
             Exit Sub
@@ -132,8 +134,8 @@ ReTry:
                         ' rewrite the registry.
                         If check_avail(True) Then
                             'set key from settings
-                            tell_split(val)
-                            set_key(val, True)
+                            tell_split(My.Settings.s)
+                            set_key(My.Settings.s, True)
                         Else
                             MsgBox("Application data was corrupted. Cannot restore configuration. [err_emp_corrupted536x5423]", vbCritical)
                         End If
@@ -144,7 +146,7 @@ ReTry:
                 Else
                     If check_avail(True) Then
                         'data in settings
-                        tell_split(val)
+                        tell_split(My.Settings.s)
 
                     Else
                         reset_app(True)
@@ -154,7 +156,7 @@ ReTry:
 
             Catch ex As Exception
                 If check_avail(True) Then
-                    tell_split(val)
+                    tell_split(My.Settings.s)
 
                 Else
                     'no data!!!
@@ -175,11 +177,12 @@ ReTry:
     Private Sub manage_reg_error()
         On Error Resume Next
         With Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
-            .CreateSubKey("PristinePerformanceInjector")
-            .CreateSubKey("Pristine")
+            .CreateSubKey("PristinePerformanceInjector").Close()
+            .CreateSubKey("Pristine").Close()
+            .Close()
         End With
         With Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
-            .CreateSubKey("Pristine Performance Injector")
+            .CreateSubKey("Pristine Performance Injector").Close()
             .Close()        'Closing the Key.
         End With
 
@@ -222,23 +225,24 @@ ReTry:
 ReTry1:
         Try
 
-            Dim shkey__ As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Pristine Performance Injector", True)
-            If offset Then
-                ' A missing value gives CInt(Nothing) = 0, so it is treated as language 0.
-                Dim c As Integer = CInt(My.Computer.Registry.GetValue(shkey__.ToString, "attrib_pilang", Nothing))
-                If c > 1 Then
-                    My.Computer.Registry.SetValue(shkey__.ToString, "attrib_pilang", int)
-                    Return int
-                Else
-                    lang = c
-                    My.Settings.lang = c
-                    My.Settings.Save()
-                    Return c
-                End If
+            Using shkey__ As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Pristine Performance Injector", True)
+                If offset Then
+                    ' A missing value gives CInt(Nothing) = 0, so it is treated as language 0.
+                    Dim c As Integer = CInt(My.Computer.Registry.GetValue(shkey__.ToString, "attrib_pilang", Nothing))
+                    If c > 1 Then
+                        My.Computer.Registry.SetValue(shkey__.ToString, "attrib_pilang", int)
+                        Return int
+                    Else
+                        lang = c
+                        My.Settings.lang = c
+                        My.Settings.Save()
+                        Return c
+                    End If
 
-            Else
-                My.Computer.Registry.SetValue(shkey__.ToString, "attrib_pilang", int)
-            End If
+                Else
+                    My.Computer.Registry.SetValue(shkey__.ToString, "attrib_pilang", int)
+                End If
+            End Using
 
         Catch ex As Exception
             ' One retry after the keys are created. A second failure returns int unchanged.

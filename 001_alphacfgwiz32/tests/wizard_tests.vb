@@ -103,12 +103,29 @@ Public Class wizard_tests
         Assert.True(settings.finished)
     End Sub
 
-    <Fact>
-    Public Sub restore_from_the_wizard_brings_back_the_snapshot_and_clears_the_finished_state()
+    ''' <summary>
+    ''' lost: what the registry has lost of the snapshot since it was saved (the key, the value, or
+    ''' the value's text), where the settings still hold it.
+    ''' </summary>
+    <Theory>
+    <InlineData("")>
+    <InlineData("key")>
+    <InlineData("value")>
+    <InlineData("text")>
+    Public Sub restore_from_the_wizard_brings_back_the_snapshot_and_clears_the_finished_state(ByVal lost As String)
         wizard.TrackBar.Value = 4
         wizard.Ch_alpha.Checked = True
         wizard.Button1_Click()
         Assert.Equal("4 4 4 4 4 4", starts())
+        Dim snapshot As String = settings.s
+        If lost = "key" Then
+            reg.delete(config_key)
+        ElseIf lost <> "" Then
+            Using key As RegistryKey = reg.open(config_key, True)
+                If lost = "value" Then key.DeleteValue("acfg_initmod1_config") Else key.SetValue("acfg_initmod1_config", "")
+                key.Flush()
+            End Using
+        End If
 
         Dim again As uc_cfg_mod1 = New Form1().cfg
         again.Button2_Click()
@@ -120,6 +137,7 @@ Public Class wizard_tests
         Assert.Equal("20000", reg.read(control, "WaitToKillServiceTimeout"))
         Assert.False(settings.finished)
         Assert.Null(reg.read(config_key, "acfg_initmod1_param"))
+        Assert.Equal(snapshot, settings.s)
     End Sub
 
     <Fact>
