@@ -28,10 +28,10 @@ Partial Public Class uc_cfg_mod1
 
     Public Function check_param_ini(jget As Boolean) As Boolean
         'function to check and validate registry key !
-        Dim scand As Boolean = False
+        Dim retried As Boolean = False
 
-' The Catch below jumps back here once, after manage_reg_error has created the keys. scand stops a
-' second loop, and a second failure falls back to the settings.
+' The Catch below jumps back here once, after manage_reg_error has created the keys. retried stops
+' a second loop, and a second failure falls back to the settings.
 ReTry:
         validate_data1_reg32()
         If jget Then
@@ -95,7 +95,7 @@ ReTry:
                 End If
 
             Catch ex As Exception
-                If scand = True Then
+                If retried = True Then
 
                     If check_avail(True) Then
                         'data in settings
@@ -105,7 +105,7 @@ ReTry:
                     End If
 
                 Else
-                    scand = True
+                    retried = True
                     manage_reg_error()
                     GoTo ReTry
                 End If
@@ -216,42 +216,42 @@ ReTry:
     End Function
 
     ''' <summary>
-    ''' With offset True, a stored language above 1 is replaced by int, which is returned. A stored
-    ''' 0 or 1 is adopted into lang and the settings. For example, stored 3 with int 0 writes 0 and
-    ''' returns 0. With offset False the value is only written and the result is 0.
+    ''' With read True, a stored language above 1 is replaced by lang_value, which is returned. A
+    ''' stored 0 or 1 is adopted into lang and the settings. For example, stored 3 with lang_value 0
+    ''' writes 0 and returns 0. With read False the value is only written and the result is 0.
     ''' </summary>
-    Public Function reg_lang(int As Integer, offset As Boolean) As Integer
-        Dim bool As Boolean = False
+    Public Function reg_lang(lang_value As Integer, read As Boolean) As Integer
+        Dim retried As Boolean = False
 ReTry1:
         Try
 
-            Using shkey__ As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Pristine Performance Injector", True)
-                If offset Then
+            Using user_key As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Pristine Performance Injector", True)
+                If read Then
                     ' A missing value gives CInt(Nothing) = 0, so it is treated as language 0.
-                    Dim c As Integer = CInt(My.Computer.Registry.GetValue(shkey__.ToString, "attrib_pilang", Nothing))
-                    If c > 1 Then
-                        My.Computer.Registry.SetValue(shkey__.ToString, "attrib_pilang", int)
-                        Return int
+                    Dim stored As Integer = CInt(My.Computer.Registry.GetValue(user_key.ToString, "attrib_pilang", Nothing))
+                    If stored > 1 Then
+                        My.Computer.Registry.SetValue(user_key.ToString, "attrib_pilang", lang_value)
+                        Return lang_value
                     Else
-                        lang = c
-                        My.Settings.lang = c
+                        lang = stored
+                        My.Settings.lang = stored
                         My.Settings.Save()
-                        Return c
+                        Return stored
                     End If
 
                 Else
-                    My.Computer.Registry.SetValue(shkey__.ToString, "attrib_pilang", int)
+                    My.Computer.Registry.SetValue(user_key.ToString, "attrib_pilang", lang_value)
                 End If
             End Using
 
         Catch ex As Exception
-            ' One retry after the keys are created. A second failure returns int unchanged.
-            If bool = False Then
-                bool = True
+            ' One retry after the keys are created. A second failure returns lang_value unchanged.
+            If retried = False Then
+                retried = True
                 manage_reg_error()
                 GoTo ReTry1
             Else
-                Return int
+                Return lang_value
             End If
         End Try
 
@@ -379,9 +379,9 @@ ReTry1:
             If My.Settings.trackb > 0 OrElse val <> "0" Then
 
                 If check_avail(True) OrElse check_avail(False) Then
-                    ' The previous position is kept in bool_residual before the TrackBar is forced
-                    ' to 0 for the restore.
-                    bool_residual = TrackBar.Value
+                    ' The previous position is kept in trackbar_residual before the TrackBar is
+                    ' forced to 0 for the restore.
+                    trackbar_residual = TrackBar.Value
                     TrackBar.Value = 0
                     set_text()
                     is_fin_restoring = True
@@ -406,7 +406,7 @@ ReTry1:
         ' Reached only when there are no command-line arguments, since that branch ends the
         ' process.
         fadebol = True
-        bool_residual = TrackBar.Value
+        trackbar_residual = TrackBar.Value
     End Sub
 
     Public Function get_host_status() As Boolean
@@ -501,12 +501,12 @@ ReTry1:
 
     End Sub
 
-    Sub setup_settings_executive(set_cboll As Boolean)
+    Sub setup_settings_executive(store As Boolean)
         ' Reload drops unsaved settings changes, so both directions work from the persisted
         ' values.
         My.Settings.Reload()
 
-        If set_cboll = False Then
+        If store = False Then
             check_param_ini(True)
 
             ' A trackb outside 0 to 5 leaves the TrackBar where it is.

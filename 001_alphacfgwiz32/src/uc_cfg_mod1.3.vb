@@ -37,8 +37,8 @@ Partial Public Class uc_cfg_mod1
             set_text()
         ElseIf step_wiz = 1 Then
             Label2.Visible = False
-            ' Runs the RadioButton4 change code once, before the first service page is built.
-            RadioButton4_CheckedChanged()
+            ' Sets the step total once, before the first service page is built.
+            set_step_total()
             service_name = "Smart Card"
             service_id = "SCardSvr"
             step_wiz += 1

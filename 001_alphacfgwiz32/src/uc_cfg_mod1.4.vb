@@ -76,7 +76,7 @@ sk:
             If check_avail(True) = True Then
                 RichTextBox1.Text = "Configuration Code (was automatically saved): " & My.Settings.s
                 Application.DoEvents()
-                wrtf(True)
+                write_code_file(True)
                 ' The whole box text goes to the clipboard, including the leading caption, not
                 ' just the code.
                 Clipboard.SetText(RichTextBox1.Text)
@@ -92,7 +92,7 @@ sk:
             If check_avail(True) = True Then
                 RichTextBox1.Text = "Codul pentru configurare (a fost salvat automat): " & My.Settings.s
                 Application.DoEvents()
-                wrtf(True)
+                write_code_file(True)
                 Clipboard.SetText(RichTextBox1.Text)
             Else
                 RichTextBox1.Text = ""
@@ -127,7 +127,7 @@ sk:
 
     ''' <summary>
     ''' Next only acts for custom (1), which moves one step, and restore (0). Presets have no
-    ''' further steps, and RadioButton4_CheckedChanged disables this button for them.
+    ''' further steps, and set_step_total disables this button for them.
     ''' </summary>
     Public Sub Button2_Click()
         If Me.TrackBar.Value = 1 Then
@@ -156,7 +156,7 @@ sk:
     ''' overwritten. A missing file is first created empty, then written by one recursive call. The
     ''' False flag stops a second recursion. Any I/O error is swallowed, so a failed save is silent.
     ''' </summary>
-    Private Sub wrtf(ByVal inerror As Boolean)
+    Private Sub write_code_file(ByVal retry As Boolean)
         Try
             Dim path As String = My.Application.Info.DirectoryPath & "\Configuration_code.txt"
             If (System.IO.File.Exists(path)) Then
@@ -165,8 +165,8 @@ sk:
                 sw.Close()
             Else
                 System.IO.File.Create(path).Close()
-                If inerror = True Then
-                    wrtf(False)
+                If retry = True Then
+                    write_code_file(False)
                 Else
                     Exit Sub
                 End If
@@ -349,7 +349,7 @@ sk:
     ''' Sets the step total for the chosen slider position: 23 for custom, 3 for restore, 2 for the
     ''' presets. Next is only enabled where Button2_Click has a path.
     ''' </summary>
-    Private Sub RadioButton4_CheckedChanged()
+    Private Sub set_step_total()
         If TrackBar.Value = 1 Then 'custom
             step_wiz_n = 23
             Me.Button2.Enabled = True
@@ -366,7 +366,7 @@ sk:
 
     ''' <summary>
     ''' Returns the control to the slider screen. The current slider position is kept in
-    ''' bool_residual before the restore panel is removed.
+    ''' trackbar_residual before the restore panel is removed.
     ''' </summary>
     Private Sub restart_wiz()
         Me.Panel4.Visible = True
@@ -375,7 +375,7 @@ sk:
         Me.Lab_desc2.TextAlign = ContentAlignment.BottomLeft
         Me.RichTextBox1.Enabled = False
         Me.RichTextBox1.Visible = False
-        bool_residual = Me.TrackBar.Value
+        trackbar_residual = Me.TrackBar.Value
         Me.Controls.Remove(rest_pan)
     End Sub
     ''' <summary>

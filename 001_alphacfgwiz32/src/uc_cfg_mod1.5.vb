@@ -240,7 +240,7 @@ Partial Public Class uc_cfg_mod1
         End If
 
 
-        RadioButton4_CheckedChanged()
+        set_step_total()
 
         ' The fade restarts only when the level actually differs from the last one shown, and only
         ' when fadebol is set.
@@ -527,14 +527,14 @@ fail:
     ''' With config False, this lowers the start mode of one service according to grade. With config
     ''' True, it backs up and snapshots the start modes of every serv value.
     ''' </summary>
-    Private Sub prop(ByVal iobit As String, ByVal config As Boolean)
+    Private Sub prop(ByVal serv_name As String, ByVal config As Boolean)
 
         If config = False Then
             Try
 
                 Dim objServItems As ManagementObject
                 Dim objPath As ManagementPath
-                Dim str = "Win32_Service.Name='" & iobit & "'"
+                Dim str = "Win32_Service.Name='" & serv_name & "'"
 
                 objPath = New ManagementPath(str)
                 objServItems = New ManagementObject(objPath)
@@ -545,26 +545,26 @@ fail:
                 ' "Automatic", "Manual" or "Disabled".
                 If settsrg = "Auto" Then
                     If grade = 2 Then
-                        change_mode(iobit, "Disabled", False, False)
-                        inherits_win32_service(iobit, 1)
+                        change_mode(serv_name, "Disabled", False, False)
+                        inherits_win32_service(serv_name, 1)
                     Else
-                        change_mode(iobit, "Manual", False, False)
+                        change_mode(serv_name, "Manual", False, False)
                     End If
 
                 ElseIf settsrg = "Manual" Then
                     If grade = 2 Then
-                        change_mode(iobit, "Disabled", False, False)
+                        change_mode(serv_name, "Disabled", False, False)
                     End If
                 Else
-                    change_mode(iobit, "Disabled", False, False)
-                    inherits_win32_service(iobit, 1)
+                    change_mode(serv_name, "Disabled", False, False)
+                    inherits_win32_service(serv_name, 1)
                 End If
 
             Catch e As Exception
 
                 ' If the WMI object cannot be read, mode 0 is tried instead. It applies the same
                 ' grade rules through a query, which matches nothing for an unknown name.
-                inherits_win32_service(iobit, 0)
+                inherits_win32_service(serv_name, 0)
 
             End Try
         Else
@@ -633,13 +633,13 @@ fail:
 
     End Sub
 
-    Private Sub change_mode(ByVal iochar As String, ByVal mode As String, ByVal reconfig As Boolean, isrest As Boolean)
+    Private Sub change_mode(ByVal serv_name As String, ByVal mode As String, ByVal reconfig As Boolean, isrest As Boolean)
         ' When reconfig is True, WMI is not touched at all and mode is ignored.
         If reconfig = False Then
             Try
                 Dim objServItems As ManagementObject
                 Dim objPath As ManagementPath
-                Dim str = "Win32_Service.Name='" & iochar & "'"
+                Dim str = "Win32_Service.Name='" & serv_name & "'"
 
                 objPath = New ManagementPath(str)
                 objServItems = New ManagementObject(objPath)
@@ -655,9 +655,9 @@ fail:
                 ' On failure, a restore falls back to mode 3 (string_rezidual). Any other change
                 ' falls back to mode 0, which applies the grade rules.
                 If isrest = False Then
-                    inherits_win32_service(iochar, 0)
+                    inherits_win32_service(serv_name, 0)
                 Else
-                    inherits_win32_service(iochar, 3)
+                    inherits_win32_service(serv_name, 3)
                 End If
 
             End Try
@@ -668,11 +668,11 @@ fail:
 
 
     ''' <summary>
-    ''' toff23 selects the action. 0 lowers the start mode and stops the service when grade is 2. 1
-    ''' only stops it when grade is 2. 2 starts it if it is Stopped. 3 sets the start mode to
+    ''' action selects what is done. 0 lowers the start mode and stops the service when grade is 2.
+    ''' 1 only stops it when grade is 2. 2 starts it if it is Stopped. 3 sets the start mode to
     ''' string_rezidual. Any other value does nothing.
     ''' </summary>
-    Public Sub inherits_win32_service(ByVal iobit As String, ByVal toff23 As Integer)
+    Public Sub inherits_win32_service(ByVal serv_name As String, ByVal action As Integer)
         On Error Resume Next
 
         Dim objStartup As Object
@@ -686,11 +686,11 @@ fail:
 
         objConfig = objStartup.ExecQuery( _
             "Select * from Win32_Service where Name = '" _
-            & iobit & "'")
+            & serv_name & "'")
         For Each objService In objConfig
             Application.DoEvents()
 
-            If toff23 = 0 Then
+            If action = 0 Then
                 If grade = 2 Then
                     If objService.State = "Running" Then
                         objService.StopService()
@@ -712,17 +712,17 @@ fail:
                     objService.ChangeStartMode("Disabled")
                 End If
 
-            ElseIf toff23 = 1 Then
+            ElseIf action = 1 Then
                 If grade = 2 Then
                     If objService.State = "Running" Then
                         objService.StopService()
                     End If
                 End If
-            ElseIf toff23 = 2 Then 'start service
+            ElseIf action = 2 Then 'start service
                 If objService.State = "Stopped" Then
                     objService.StartService()
                 End If
-            ElseIf toff23 = 3 Then 'restore service
+            ElseIf action = 3 Then 'restore service
                 objService.ChangeStartMode(string_rezidual)
             End If
         Next

@@ -80,7 +80,7 @@ Partial Public Class uc_cfg_mod1
     Dim cnt As Integer = 0
     Dim finish_button As Boolean = True
     Dim homepaget As String
-    Dim bool_residual As Integer = 3
+    Dim trackbar_residual As Integer = 3
     Dim oldimage1 As Bitmap
     Dim newimage1 As Bitmap
     Dim oldimage2 As Bitmap

@@ -9,7 +9,7 @@ Public Class uc_pnrestore
     ''' </summary>
     Private Sub Lab_ex_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Lab_ex.LinkClicked
         populate_txtbox()
-        check_xy(False)
+        check_option(False)
     End Sub
 
     ''' <summary>
@@ -27,7 +27,7 @@ Public Class uc_pnrestore
     End Sub
 
     Private Sub tb_ckey_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb_ckey.Click
-        check_xy(False)
+        check_option(False)
     End Sub
 
     Private Sub tb_ckey_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb_ckey.DoubleClick
@@ -35,14 +35,14 @@ Public Class uc_pnrestore
     End Sub
 
     Private Sub lab_cdesc1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lab_cdesc1.Click
-        check_xy(True)
+        check_option(True)
     End Sub
 
     ''' <summary>
     ''' Records the chosen option in trackb: 0 for original configuration, 5 for the user's own.
     ''' </summary>
-    Private Sub check_xy(ByVal one As Boolean)
-        If one = True Then
+    Private Sub check_option(ByVal original As Boolean)
+        If original = True Then
             rb_1_o.Checked = True
             rb_2_oc.Checked = False
             My.Settings.trackb = 0
@@ -55,7 +55,7 @@ Public Class uc_pnrestore
     End Sub
 
     Private Sub Lab_cdesc2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_cdesc2.Click
-        check_xy(False)
+        check_option(False)
 
     End Sub
 End Class

@@ -46,7 +46,7 @@ Public Class frm_about
         System.Diagnostics.Process.Start("http://orbis-softlab.it.example/registry-repair")
     End Sub
 
-    Private Sub about_help_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_about_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If My.Settings.lang = 0 Then
             Me.Text = "About Pristine(r) Registry Repair"
             vert = "Version "

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class frm_backup
     Dim saved_loc As String
-    Private save_message01 As String = "Backup is saved in: "
+    Private save_message As String = "Backup is saved in: "
     Dim backup_name1 As String = "PristineRegistryRepair_RegBackupFile_node1.reg"
     Dim backup_name2 As String = "PristineRegistryRepair_RegBackupFile_node2.reg"
     Dim backup_name3 As String = "PristineRegistryRepair_RegBackupFile_node3.reg"
@@ -15,17 +15,17 @@ Public Class frm_backup
 
     Private Sub frm_backup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
-        ' This must be set before set_text2 runs, because Label1 shows this path.
+        ' This must be set before set_text runs, because Label1 shows this path.
         saved_loc = My.Application.Info.DirectoryPath.ToString + "\Backups\Registry"
-        Call set_text2()
+        Call set_text()
     End Sub
 
-    Private Sub set_text2()
+    Private Sub set_text()
         ' Any other lang value keeps the designer's English text, but Label1 is still set below.
         If My.Settings.lang = 0 Then
             Me.Text = "Manage Registry Backup"
             lab_tl.Text = "In case of damage, once saved, registry settings can be restored."
-            save_message01 = "Backup is saved in: "
+            save_message = "Backup is saved in: "
             Button2.Text = "Load Backup"
             Button3.Text = "Close"
             Button1.Text = "Save Backup"
@@ -34,14 +34,14 @@ Public Class frm_backup
         ElseIf My.Settings.lang = 1 Then
             Me.Text = "Gestionati copia de rezerva a Registrului"
             lab_tl.Text = "În caz de avarie, o dată salvate, setările de registru pot fi restaurate."
-            save_message01 = "Copia de rezervă este salvată în: "
+            save_message = "Copia de rezervă este salvată în: "
             Button2.Text = "Incărcați Copia de Rezervă"
             Button3.Text = "Inchideți"
             Button1.Text = "Salvați Copia de Rezervă"
             messagebox_data = "Gata!"
             wait_str = "Asteptati ..."
         End If
-        Label1.Text = save_message01 + saved_loc
+        Label1.Text = save_message + saved_loc
     End Sub
 
     Sub RegeditExport(ByVal sKey As String, ByVal sFilename As String)
@@ -81,7 +81,7 @@ Public Class frm_backup
             Me.Close()
         Catch ex As Exception
             Call err_mess(ErrorToString())
-            Call set_text2()
+            Call set_text()
         End Try
     End Sub
 
@@ -95,8 +95,8 @@ Public Class frm_backup
         End If
     End Sub
 
-    Private Sub err_mess(ByVal messe As String)
-        MsgBox("An error has occurred." + vbNewLine + "Error code: " + messe, MsgBoxStyle.Critical, "Pristine(r) Registry Repair")
+    Private Sub err_mess(ByVal message As String)
+        MsgBox("An error has occurred." + vbNewLine + "Error code: " + message, MsgBoxStyle.Critical, "Pristine(r) Registry Repair")
     End Sub
 
     Private Sub import_n()
@@ -126,7 +126,7 @@ Public Class frm_backup
                 Process.Start(saved_loc + "\" + backup_name5)
             Catch ex1 As Exception
                 Call err_mess(ErrorToString())
-                Call set_text2()
+                Call set_text()
             End Try
         End Try
 
