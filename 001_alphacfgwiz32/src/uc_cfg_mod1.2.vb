@@ -450,10 +450,10 @@ ReTry1:
                         ' The key must be digits separated by spaces. The spaces are counted and
                         ' compared with key_min_spac. For example, "12 34 56" has 2 spaces, so
                         ' with key_min_spac 3 the user is asked to confirm.
-                        If IsNumeric(rest_pan.tb_ckey.Text.Replace(" ", "").ToString) AndAlso rest_pan.tb_ckey.Text.Contains(" ") Then
+                        If IsNumeric(rest_pan.tb_ckey.Text.Replace(" ", "")) AndAlso rest_pan.tb_ckey.Text.Contains(" ") Then
                             cnt = 0
                             For Each crt As Char In rest_pan.tb_ckey.Text
-                                If CStr(crt) = " " Then
+                                If crt = " "c Then
                                     cnt += 1
                                 End If
                                 Application.DoEvents()

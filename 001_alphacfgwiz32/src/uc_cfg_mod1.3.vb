@@ -22,7 +22,7 @@ Partial Public Class uc_cfg_mod1
         If step_wiz = 0 Then
             ' Step 0 only resets the page before the first service. It sets the "NULL" markers,
             ' labels the step, and calls restart_wiz and set_text in that order.
-            RichTextBox1.Size = New Point(203, 64)
+            RichTextBox1.Size = New Size(203, 64)
             ' The literal text "NULL", not Nothing, is stored when a step has no single Windows
             ' service behind it. Steps 12, 20 and 21 and the harmful-services step also keep
             ' "NULL".

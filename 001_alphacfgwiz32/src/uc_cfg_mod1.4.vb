@@ -63,7 +63,7 @@ sk:
         ElseIf Me.TrackBar.Value = 0 Then
             RichTextBox1.ForeColor = Color.FromArgb(34, 33, 63) 'restore
         End If
-        RichTextBox1.Size = New Point(374, 52)
+        RichTextBox1.Size = New Size(374, 52)
         RichTextBox1.Visible = True
         If get_lang() = 0 Then
             service_description1 = "Pristine(r) ALPHA CFG Wizard has finished configuring your system. You can leave this wizard."

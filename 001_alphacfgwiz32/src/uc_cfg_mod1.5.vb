@@ -16,11 +16,11 @@ Partial Public Class uc_cfg_mod1
         ' 130 pixels to make room for it.
         If TrackBar.Value = 4 OrElse TrackBar.Value = 3 Then
             Ch_alpha.Visible = True
-            Label2.Size = New Point(134, 130)
+            Label2.Size = New Size(134, 130)
             load_rect_settings()
         Else
             Ch_alpha.Visible = False
-            Label2.Size = New Point(134, 163)
+            Label2.Size = New Size(134, 163)
         End If
 
         If TrackBar.Value <> 0 Then
@@ -416,7 +416,6 @@ Partial Public Class uc_cfg_mod1
         Dim sps As Boolean = False
         Dim ct As Integer = 0
         Dim mls() As String
-        Dim high As String
 
         mls = sp.Split(" ")
 
@@ -447,7 +446,6 @@ Partial Public Class uc_cfg_mod1
             ' Only services that were Automatic in the snapshot are started again.
             If prepair_split(mls(ct)) = "Automatic" Then
                 If serv_item = serv.Themes Or serv_item = serv.UxTuneUp Then
-                    high = serv_item.ToString()
                     ' When cstart_themes returns False, Themes and UxTuneUp keep their restored
                     ' mode but are not restarted.
                     If cstart_themes() = False Then
@@ -532,12 +530,7 @@ fail:
         If config = False Then
             Try
 
-                Dim objServItems As ManagementObject
-                Dim objPath As ManagementPath
-                Dim str = "Win32_Service.Name='" & serv_name & "'"
-
-                objPath = New ManagementPath(str)
-                objServItems = New ManagementObject(objPath)
+                Dim objServItems As New ManagementObject(New ManagementPath("Win32_Service.Name='" & serv_name & "'"))
 
                 settsrg = objServItems("StartMode").ToString
 
@@ -577,21 +570,13 @@ fail:
             ' call fails.
             If My.Settings.finished = False Or check_avail(True) = False Or check_avail(False) = False Then
 
-                Dim ct2 = 0
-
                 s = ""
 
                 For serv_item As serv = serv.SCardSvr To 73
-                    test = serv_item.ToString()
                     Application.DoEvents()
 
                     Try
-                        Dim objServItems As ManagementObject
-                        Dim objPath As ManagementPath
-                        Dim str = "Win32_Service.Name='" & serv_item.ToString() & "'"
-
-                        objPath = New ManagementPath(str)
-                        objServItems = New ManagementObject(objPath)
+                        Dim objServItems As New ManagementObject(New ManagementPath("Win32_Service.Name='" & serv_item.ToString() & "'"))
 
                         settsrg = objServItems("StartMode").ToString
 
@@ -608,15 +593,12 @@ fail:
                         End If
                         s = s & settsrg & " "
 
-                        ct2 = ct2 + 1
-
                     Catch ex As ManagementException
                         ' A service that cannot be read still gets a token. This keeps positions
                         ' aligned with the enum, and tell_split restores such a service as
                         ' Automatic.
                         settsrg = "0101"
                         s = s & settsrg & " "
-                        ct2 = ct2 + 1
                     End Try
 
                 Next
@@ -637,18 +619,9 @@ fail:
         ' When reconfig is True, WMI is not touched at all and mode is ignored.
         If reconfig = False Then
             Try
-                Dim objServItems As ManagementObject
-                Dim objPath As ManagementPath
-                Dim str = "Win32_Service.Name='" & serv_name & "'"
+                Dim objServItems As New ManagementObject(New ManagementPath("Win32_Service.Name='" & serv_name & "'"))
 
-                objPath = New ManagementPath(str)
-                objServItems = New ManagementObject(objPath)
-
-                Dim controlsArray As Object() = New Object(0) {}
-
-                controlsArray(0) = mode
-
-                objServItems.InvokeMethod("ChangeStartMode", controlsArray)
+                objServItems.InvokeMethod("ChangeStartMode", New Object() {mode})
 
             Catch e As Exception
 

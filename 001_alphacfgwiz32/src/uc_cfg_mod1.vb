@@ -97,7 +97,6 @@ Partial Public Class uc_cfg_mod1
     Dim s As String
     Dim settsrg As String
     Dim grade As Integer = 1
-    Dim test As String
     Dim percenthost1 As Integer
     Dim uf As Integer
     Dim c As Integer = 1

@@ -16,7 +16,7 @@ Public Class frm_backup
     Private Sub frm_backup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
         ' This must be set before set_text runs, because Label1 shows this path.
-        saved_loc = My.Application.Info.DirectoryPath.ToString + "\Backups\Registry"
+        saved_loc = My.Application.Info.DirectoryPath + "\Backups\Registry"
         Call set_text()
     End Sub
 
@@ -145,7 +145,7 @@ Public Class frm_backup
         Call check_dir()
         ' The path is rebuilt and the folder created first, so Explorer always opens an existing
         ' folder.
-        saved_loc = My.Application.Info.DirectoryPath.ToString + "\Backups\Registry"
+        saved_loc = My.Application.Info.DirectoryPath + "\Backups\Registry"
         Process.Start(saved_loc)
     End Sub
 
