@@ -273,7 +273,7 @@ Partial Public Class uc_cfg_mod1
                 CheckBox1.Checked = False
             End If
             ' This step is a tweak, not a service, so it uses the en prefix on the checkbox. The
-            ' title at 257 carries no prefix at all.
+            ' title carries no prefix at all.
             CheckBox1.Text = en
             service_description2 = ""
             Lab_desc1.Text = service_description1

@@ -195,55 +195,55 @@ sk:
     ''' goes to ch_n_min_one. With a total of 2 or 3, step 2 always lands on ch1.
     ''' </summary>
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
-        If step_wiz = 2 Then ' enable or disable auto logon
+        If step_wiz = 2 Then
             If CheckBox1.Checked Then
                 My.Settings.ch1 = True
             Else
                 My.Settings.ch1 = False
             End If
-        ElseIf step_wiz = 3 Then ' disable ui effects
+        ElseIf step_wiz = 3 Then
             If CheckBox1.Checked Then
                 My.Settings.ch2 = True
             Else
                 My.Settings.ch2 = False
             End If
-        ElseIf step_wiz = 4 Then ' show logon msg auth
+        ElseIf step_wiz = 4 Then
             If CheckBox1.Checked Then
                 My.Settings.ch3 = True
             Else
                 My.Settings.ch3 = False
             End If
-        ElseIf step_wiz = 5 Then ' show wellcome logon screen
+        ElseIf step_wiz = 5 Then
             If CheckBox1.Checked Then
                 My.Settings.ch4 = True
             Else
                 My.Settings.ch4 = False
             End If
-        ElseIf step_wiz = 6 Then ' show diagdebug
+        ElseIf step_wiz = 6 Then
             If CheckBox1.Checked Then
                 My.Settings.ch5 = True
             Else
                 My.Settings.ch5 = False
             End If
-        ElseIf step_wiz = 7 Then ' use classic view.
+        ElseIf step_wiz = 7 Then
             If CheckBox1.Checked Then
                 My.Settings.ch6 = True
             Else
                 My.Settings.ch6 = False
             End If
-        ElseIf step_wiz = 8 Then ' displays actual content of the window
+        ElseIf step_wiz = 8 Then
             If CheckBox1.Checked Then
                 My.Settings.ch7 = True
             Else
                 My.Settings.ch7 = False
             End If
-        ElseIf step_wiz = 9 Then ' Noroaming Profiles
+        ElseIf step_wiz = 9 Then
             If CheckBox1.Checked Then
                 My.Settings.ch8 = True
             Else
                 My.Settings.ch8 = False
             End If
-        ElseIf step_wiz = 10 Then ' Chk Diskin
+        ElseIf step_wiz = 10 Then
             If CheckBox1.Checked Then
                 My.Settings.ch9 = True
             Else
