@@ -15,12 +15,12 @@ Public Class frm_backup
 
     Private Sub frm_backup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
-        ' This must be set before set_text runs, because Label1 shows this path.
+        ' This must be set before set_text2 runs, because Label1 shows this path.
         saved_loc = My.Application.Info.DirectoryPath + "\Backups\Registry"
-        Call set_text()
+        Call set_text2()
     End Sub
 
-    Private Sub set_text()
+    Private Sub set_text2()
         ' Any other lang value keeps the designer's English text, but Label1 is still set below.
         If My.Settings.lang = 0 Then
             Me.Text = "Manage Registry Backup"
@@ -81,7 +81,7 @@ Public Class frm_backup
             Me.Close()
         Catch ex As Exception
             Call err_mess(ErrorToString())
-            Call set_text()
+            Call set_text2()
         End Try
     End Sub
 
@@ -126,7 +126,7 @@ Public Class frm_backup
                 Process.Start(saved_loc + "\" + backup_name5)
             Catch ex1 As Exception
                 Call err_mess(ErrorToString())
-                Call set_text()
+                Call set_text2()
             End Try
         End Try
 
