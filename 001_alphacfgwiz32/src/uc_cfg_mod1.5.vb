@@ -705,25 +705,25 @@ fail:
 
         On Error Resume Next
 
-        ' Example: with uf = 15 and c = 2, reaching 32 falls in the band above 30 and up to 45, so
-        ' puff becomes 2.
-        percenthost1 = percenthost1 + c
+        ' Example: with stage_span = 15 and progress_step = 2, reaching 32 falls in the band above 30
+        ' and up to 45, so puff becomes 2.
+        percenthost1 = percenthost1 + progress_step
 
         wpctro.percent = percenthost1
 
-        If percenthost1 <= uf Then
+        If percenthost1 <= stage_span Then
             wpctro.puff = 0
-        ElseIf percenthost1 > uf And percenthost1 <= uf * 2 Then
+        ElseIf percenthost1 > stage_span And percenthost1 <= stage_span * 2 Then
             wpctro.puff = 1
-        ElseIf percenthost1 > uf * 2 And percenthost1 <= uf * 3 Then
+        ElseIf percenthost1 > stage_span * 2 And percenthost1 <= stage_span * 3 Then
             wpctro.puff = 2
-        ElseIf percenthost1 > uf * 3 And percenthost1 <= uf * 4 Then
+        ElseIf percenthost1 > stage_span * 3 And percenthost1 <= stage_span * 4 Then
             wpctro.puff = 3
-        ElseIf percenthost1 > uf * 4 And percenthost1 <= uf * 5 Then
+        ElseIf percenthost1 > stage_span * 4 And percenthost1 <= stage_span * 5 Then
             wpctro.puff = 4
-        ElseIf percenthost1 > uf * 5 And percenthost1 <= uf * 6 Then
+        ElseIf percenthost1 > stage_span * 5 And percenthost1 <= stage_span * 6 Then
             wpctro.puff = 5
-        ElseIf percenthost1 > (uf * 5) And percenthost1 <= 100 Then
+        ElseIf percenthost1 > (stage_span * 5) And percenthost1 <= 100 Then
             wpctro.puff = 6
         End If
 
@@ -752,9 +752,9 @@ fail:
             tell_split(rest_pan.tb_ckey.Text)
         Else
             prop("", True)
-            ' The backup and the snapshot fill the bar up to where each serv value adds c, so
-            ' it ends with the last one.
-            percenthost1 = 100 - 74 * c
+            ' The backup and the snapshot fill the bar up to where each serv value adds progress_step,
+            ' so it ends with the last one.
+            percenthost1 = 100 - 74 * progress_step
 
             ' Grade 2 disables and stops: at level 4 with the experimental engines, and at
             ' custom with its experimental engines step (ch21).
@@ -817,8 +817,8 @@ fail:
     Private Sub show_progress(ByVal done As Boolean)
         If Not done Then
             percenthost1 = 0
-            uf = 100 \ 6
-            c = 1
+            stage_span = 100 \ 6
+            progress_step = 1
         End If
         wpctro.buttbool = done
         wpctro.Show()

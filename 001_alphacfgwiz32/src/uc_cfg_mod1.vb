@@ -98,8 +98,8 @@ Partial Public Class uc_cfg_mod1
     Dim settsrg As String
     Dim grade As Integer = 1
     Dim percenthost1 As Integer
-    Dim uf As Integer
-    Dim c As Integer = 1
+    Dim stage_span As Integer
+    Dim progress_step As Integer = 1
     Dim activated2 As Boolean = True
     Dim _fadeOpacity2 As Single = 0.0!
     Dim _fadeOpacity3 As Single = 0.0!
