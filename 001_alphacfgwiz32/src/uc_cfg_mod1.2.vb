@@ -26,7 +26,7 @@ Partial Public Class uc_cfg_mod1
         End Try
     End Sub
 
-    Public Function check_param_ini(jget As Boolean) As Boolean
+    Public Function check_param_ini(read_level As Boolean) As Boolean
         'function to check and validate registry key !
         Dim retried As Boolean = False
 
@@ -34,7 +34,7 @@ Partial Public Class uc_cfg_mod1
 ' a second loop, and a second failure falls back to the settings.
 ReTry:
         validate_data1_reg32()
-        If jget Then
+        If read_level Then
             Try
                 ' regKey1.ToString gives the full key path, which Registry.GetValue takes as its
                 ' key name.
@@ -116,9 +116,9 @@ ReTry:
         Else
             Try
 
-                ' With jget False every path returns False, so the call is only for its effects.
-                ' The registry config wins when present, and the settings copy is filled from it
-                ' when empty.
+                ' With read_level False every path returns False, so the call is only for its
+                ' effects. The registry config wins when present, and the settings copy is filled
+                ' from it when empty.
                 If Not My.Computer.Registry.GetValue(regKey1.ToString, "acfg_initmod1_config", Nothing) Is Nothing Then
                     val = My.Computer.Registry.GetValue(regKey1.ToString, "acfg_initmod1_config", Nothing)
                     If check_avail(False) Then
@@ -258,13 +258,13 @@ ReTry1:
     End Function
 
     ''' <summary>
-    ''' With one False nothing happens. DeleteValue with False does not fail when the param is
+    ''' With reset False nothing happens. DeleteValue with False does not fail when the param is
     ''' already absent.
     ''' </summary>
-    Private Sub reset_app(one As Boolean)
+    Private Sub reset_app(reset As Boolean)
         On Error Resume Next
         validate_data1_reg32()
-        If one Then
+        If reset Then
             My.Settings.finished = False
             finished_host1 = False
             My.Settings.trackb = 0
@@ -278,10 +278,10 @@ ReTry1:
     ''' The settings are changed but not saved here. setup_settings_executive saves them after
     ''' calling this.
     ''' </summary>
-    Private Sub set_key(str As String, param As Boolean)
+    Private Sub set_key(str As String, config As Boolean)
         On Error Resume Next
         validate_data1_reg32()
-        If param Then
+        If config Then
             regKey1.SetValue("acfg_initmod1_config", str)
             My.Settings.s = str
         Else
@@ -293,11 +293,11 @@ ReTry1:
     End Sub
 
     ''' <summary>
-    ''' md False checks the registry config, and md True checks My.Settings.s. The registry branch
-    ''' also overwrites the shared val field, and a missing value returns False.
+    ''' from_settings False checks the registry config, and from_settings True checks My.Settings.s.
+    ''' The registry branch also overwrites the shared val field, and a missing value returns False.
     ''' </summary>
-    Private Function check_avail(md As Boolean) As Boolean
-        If md = False Then
+    Private Function check_avail(from_settings As Boolean) As Boolean
+        If from_settings = False Then
             validate_data1_reg32()
             If Not My.Computer.Registry.GetValue(regKey1.ToString, "acfg_initmod1_config", Nothing) Is Nothing Then
 

@@ -388,36 +388,36 @@ Partial Public Class uc_cfg_mod1
     ''' <summary>
     ''' Decodes one token from the snapshot built in prop. Only "0" and "1" map to Disabled and
     ''' Manual. Every other token, including "00", "11" and "0101", becomes Automatic. Each call
-    ''' also sets string_rezidual, which mode 3 of inherits_win32_service applies.
+    ''' also sets residual_mode, which mode 3 of inherits_win32_service applies.
     ''' </summary>
     Private Function prepair_split(ByVal str As String) As String
         If str = "0" Then
-            string_rezidual = "Disabled"
+            residual_mode = "Disabled"
             Return "Disabled"
         ElseIf str = "1" Then
-            string_rezidual = "Manual"
+            residual_mode = "Manual"
             Return "Manual"
         ElseIf str = "00" Then
-            string_rezidual = "Automatic"
+            residual_mode = "Automatic"
             Return "Automatic"
         Else
-            string_rezidual = "Automatic"
+            residual_mode = "Automatic"
             Return "Automatic"
         End If
     End Function
 
     ''' <summary>
-    ''' sp must hold one space-separated token per serv value from SCardSvr to 73, in enum order.
+    ''' code must hold one space-separated token per serv value from SCardSvr to 73, in enum order.
     ''' Tokens are matched to services by position only.
     ''' </summary>
-    Private Sub tell_split(ByVal sp As String)
+    Private Sub tell_split(ByVal code As String)
         On Error Resume Next
 
         Dim sps As Boolean = False
         Dim ct As Integer = 0
-        Dim mls() As String
+        Dim tokens() As String
 
-        mls = sp.Split(" ")
+        tokens = code.Split(" ")
 
 
         For serv_item As serv = serv.SCardSvr To 73
@@ -431,8 +431,8 @@ Partial Public Class uc_cfg_mod1
                 sps = False
             End If
             ' With isrest True, a failed change falls back to mode 3. That reapplies
-            ' string_rezidual, which prepair_split has just set for this same service.
-            change_mode(serv_item.ToString(), prepair_split(mls(ct)), False, True)
+            ' residual_mode, which prepair_split has just set for this same service.
+            change_mode(serv_item.ToString(), prepair_split(tokens(ct)), False, True)
             ct = ct + 1
         Next
 
@@ -444,7 +444,7 @@ Partial Public Class uc_cfg_mod1
             increase_onhost()
 
             ' Only services that were Automatic in the snapshot are started again.
-            If prepair_split(mls(ct)) = "Automatic" Then
+            If prepair_split(tokens(ct)) = "Automatic" Then
                 If serv_item = serv.Themes Or serv_item = serv.UxTuneUp Then
                     ' When cstart_themes returns False, Themes and UxTuneUp keep their restored
                     ' mode but are not restarted.
@@ -452,7 +452,7 @@ Partial Public Class uc_cfg_mod1
                         GoTo fail
                     End If
                 End If
-                string_rezidual = "Automatic"
+                residual_mode = "Automatic"
                 ' Mode 3 must run before mode 2 so that a service still Disabled has its start
                 ' mode set before the start attempt.
                 inherits_win32_service(serv_item.ToString(), 3)
@@ -532,11 +532,11 @@ fail:
 
                 Dim objServItems As New ManagementObject(New ManagementPath("Win32_Service.Name='" & serv_name & "'"))
 
-                settsrg = objServItems("StartMode").ToString
+                start_mode = objServItems("StartMode").ToString
 
                 ' WMI reports "Auto" for automatic services. ChangeStartMode, however, expects
                 ' "Automatic", "Manual" or "Disabled".
-                If settsrg = "Auto" Then
+                If start_mode = "Auto" Then
                     If grade = 2 Then
                         change_mode(serv_name, "Disabled", False, False)
                         inherits_win32_service(serv_name, 1)
@@ -544,7 +544,7 @@ fail:
                         change_mode(serv_name, "Manual", False, False)
                     End If
 
-                ElseIf settsrg = "Manual" Then
+                ElseIf start_mode = "Manual" Then
                     If grade = 2 Then
                         change_mode(serv_name, "Disabled", False, False)
                     End If
@@ -578,27 +578,27 @@ fail:
                     Try
                         Dim objServItems As New ManagementObject(New ManagementPath("Win32_Service.Name='" & serv_item.ToString() & "'"))
 
-                        settsrg = objServItems("StartMode").ToString
+                        start_mode = objServItems("StartMode").ToString
 
                         ' Example encoding: Disabled, Auto, Manual produces "0 00 1 ". Every token
                         ' is followed by a space, including the last.
-                        If settsrg = "Disabled" Then
-                            settsrg = "0"
-                        ElseIf settsrg = "Manual" Then
-                            settsrg = "1"
-                        ElseIf settsrg = "Auto" Then
-                            settsrg = "00"
+                        If start_mode = "Disabled" Then
+                            start_mode = "0"
+                        ElseIf start_mode = "Manual" Then
+                            start_mode = "1"
+                        ElseIf start_mode = "Auto" Then
+                            start_mode = "00"
                         Else
-                            settsrg = "11"
+                            start_mode = "11"
                         End If
-                        s = s & settsrg & " "
+                        s = s & start_mode & " "
 
                     Catch ex As ManagementException
                         ' A service that cannot be read still gets a token. This keeps positions
                         ' aligned with the enum, and tell_split restores such a service as
                         ' Automatic.
-                        settsrg = "0101"
-                        s = s & settsrg & " "
+                        start_mode = "0101"
+                        s = s & start_mode & " "
                     End Try
 
                 Next
@@ -625,7 +625,7 @@ fail:
 
             Catch e As Exception
 
-                ' On failure, a restore falls back to mode 3 (string_rezidual). Any other change
+                ' On failure, a restore falls back to mode 3 (residual_mode). Any other change
                 ' falls back to mode 0, which applies the grade rules.
                 If isrest = False Then
                     inherits_win32_service(serv_name, 0)
@@ -643,7 +643,7 @@ fail:
     ''' <summary>
     ''' action selects what is done. 0 lowers the start mode and stops the service when grade is 2.
     ''' 1 only stops it when grade is 2. 2 starts it if it is Stopped. 3 sets the start mode to
-    ''' string_rezidual. Any other value does nothing.
+    ''' residual_mode. Any other value does nothing.
     ''' </summary>
     Public Sub inherits_win32_service(ByVal serv_name As String, ByVal action As Integer)
         On Error Resume Next
@@ -696,7 +696,7 @@ fail:
                     objService.StartService()
                 End If
             ElseIf action = 3 Then 'restore service
-                objService.ChangeStartMode(string_rezidual)
+                objService.ChangeStartMode(residual_mode)
             End If
         Next
     End Sub

@@ -93,9 +93,9 @@ Partial Public Class uc_cfg_mod1
     ''' </summary>
     Dim wpctr As New pristinemdlctr.winprlib
     Dim wpctro As New pristinemdlctr.proc_diag
-    Dim string_rezidual As String = "Auto"
+    Dim residual_mode As String = "Auto"
     Dim s As String
-    Dim settsrg As String
+    Dim start_mode As String
     Dim grade As Integer = 1
     Dim percenthost1 As Integer
     Dim stage_span As Integer
