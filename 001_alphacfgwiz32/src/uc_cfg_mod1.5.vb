@@ -762,9 +762,9 @@ fail:
             If (TrackBar.Value = 4 AndAlso My.Settings.ch_alpha_rect1) OrElse (TrackBar.Value = 1 AndAlso My.Settings.ch21) Then
                 grade = 2
             End If
-            ' Visual effects go off at level 4, at level 3 with its option box, and at custom
-            ' with step 19 (ch19).
-            Dim effects As Boolean = TrackBar.Value = 4 OrElse (TrackBar.Value = 3 AndAlso My.Settings.ch_alpha_rect2) OrElse (TrackBar.Value = 1 AndAlso My.Settings.ch19)
+            ' Visual effects go off where cstart_themes keeps the themes from restarting: at level
+            ' 4, at level 3 with its option box, and at custom with step 19 (ch19).
+            Dim effects As Boolean = Not cstart_themes()
 
             For serv_item As serv = serv.SCardSvr To 73
                 Application.DoEvents()
